@@ -1,0 +1,3 @@
+Partial Class FrmProva
+
+End Class

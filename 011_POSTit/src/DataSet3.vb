@@ -1,0 +1,2 @@
+Partial Class DataSet3
+End Class
