@@ -104,6 +104,14 @@ Public Class CFormigó
             m_Ex = ModulEx
         End Set
     End Property
+    Public Property ModulDeformacioLongitudinalFormigoA28Dies() As Double
+        Get
+            Return m_Ex
+        End Get
+        Set(ByVal Modul As Double)
+            m_Ex = Modul
+        End Set
+    End Property
     Public Property Poisson() As Double
         Get
             Return m_Poisson

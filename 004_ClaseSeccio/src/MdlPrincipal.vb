@@ -11,8 +11,8 @@ Module MdlPrincipal
         Dim valor As Double
         Dim valor1, valor2 As Double
 
-        valor1 = Coleccio.Item(0).InerciaZ()
-        valor2 = Coleccio.Item(0).InerciaZ()
+        valor1 = Coleccio(0).InerciaZ()
+        valor2 = Coleccio(0).InerciaZ()
 
         ' Runs before the C2 reads below, so they show whatever this call leaves in C2.
         CarregaDadesDeProva()

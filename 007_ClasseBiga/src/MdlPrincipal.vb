@@ -12,8 +12,8 @@ Module MdlPrincipal
         Dim LongitudTram, AreaSeccio As Double
         ' Index 0 below reads the first material and section defined, so these definitions must
         ' come before the lookups.
-        ColFormigo.DefinirMaterial(2000000, 35000000, 70, 0.25, 25000)
-        ColSeccio.AfegirSeccioEnTe(9, 0.7, 0.3, 5)
+        ColFormigo.DefinirMaterial("HA-25", 35000000, 0.2, 0, 0, 25000, 25000, 25000000, 33000000, 16670000, 0.25, 1.5)
+        ColSeccio.AfegirSeccioEnTe("T", 9, 0.7, 0.3, 5)
         AreaSeccio = ColSeccio.EntrarDinsDelComponentDeLaColeccio(0).Area
         Seccio = ColSeccio.EntrarDinsDelComponentDeLaColeccio(0)
         Formigo = ColFormigo.EntrarDinsDelComponentDeLaColeccio(0)

@@ -1,0 +1,8 @@
+Imports Xunit
+
+Public Class BigaTests
+    <Fact>
+    Public Sub Placeholder()
+        Assert.True(True)
+    End Sub
+End Class
