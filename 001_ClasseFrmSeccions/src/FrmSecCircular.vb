@@ -8,6 +8,7 @@ Public Class FrmSecCircular
     Public m_Carregat As Boolean = False
     Public m_Cancelat As Boolean = False
     Public m_EstemEditantCircular As Boolean = False
+    Private m_Pintant As Boolean = False 'Cert mentre el Paint redibuixa: llavors no s'obre cap avís
 
     Private WithEvents FrmAvisDades As FrmAvisDades 'Les dades de la Dxf son Zero
     Private WithEvents FrmAvis5 As FrmAvis5 'Les dimensions son menors de 5mm
@@ -20,7 +21,7 @@ Public Class FrmSecCircular
 
         ' A new instance is assigned on every call, even when it is not shown. Because the field
         ' is WithEvents, only the latest instance's FormClosing and Disposed reach this form.
-        FrmAvis5 = New FrmAvis5 'El Form d'Avis per deixar un missatge a pantalla
+        If Not m_Pintant Then FrmAvis5 = New FrmAvis5 'El Form d'Avis per deixar un missatge a pantalla
 
         Dim Xmax As Double 'Amplada en pixels del form
         Dim Ymax As Double 'Alçada en pixels del form
@@ -37,6 +38,7 @@ Public Class FrmSecCircular
         ' FrmAvis5_FormClosing replaces any value under 5 with 10, and then FrmAvis5_Disposed
         ' redraws, in that order.
         If m_Dada1 < 5 Then
+            If m_Pintant Then Exit Sub
             FrmAvis5.Dada1 = Val(TextBox1.Text)
             FrmAvis5.Show()
             Exit Sub
@@ -349,6 +351,16 @@ Public Class FrmSecCircular
     End Sub
 
     ''' <summary>
+    ''' On Mono the drawing made in Load is wiped when the form is first painted, and nothing else
+    ''' repaints it, so every Paint draws the section again, without warnings.
+    ''' </summary>
+    Private Sub FrmSecCircular_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        m_Pintant = True
+        DibuixarCercle()
+        m_Pintant = False
+    End Sub
+
+    ''' <summary>
     ''' Closing with the title bar's close box sets neither m_Cancelat nor m_EsAcceptat.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -365,8 +377,8 @@ Public Class FrmSecCircular
             Exit Sub
         End If
 
-        ' m_Dada1 holds the value read by the last DibuixarCercle call that got past the zero
-        ' test.
+        'Comprovem el text actual, encara que no s'hagi premut Enter
+        m_Dada1 = Val(TextBox1.Text)
         If m_Dada1 < 5 Then
             FrmAvis5 = New FrmAvis5
             FrmAvis5.ShowDialog()

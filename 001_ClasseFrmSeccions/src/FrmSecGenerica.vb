@@ -18,6 +18,8 @@ Public Class FrmSecGenerica
     Public m_Cancelat As Boolean = False
     'Per indiciar quan estem editant una genèrica.
     Public m_EstemEditantGenerica As Boolean = False
+    'Cert mentre el Paint redibuixa: llavors no s'obre cap avís
+    Private m_Pintant As Boolean = False
 
 #End Region
 
@@ -35,14 +37,14 @@ Public Class FrmSecGenerica
 #Region "Procediment per dibuixar la secció genèrica."
     ''' <summary>
     ''' Draws with CreateGraphics, so the picture is not kept and the next repaint of the form
-    ''' erases it. This is why the warning handlers call this method again.
+    ''' erases it. This is why the warning handlers and the Paint handler call this method again.
     ''' </summary>
     Public Sub DibuixarGenerica()
  
         Dim Grafic As System.Drawing.Graphics = Me.CreateGraphics()
 
         'Per si apareix el formulari en el que demana que es doni valors pel DE.
-        Me.FrmAvis6 = New FrmAvis6
+        If Not m_Pintant Then Me.FrmAvis6 = New FrmAvis6
 
         'Si no hi ha dades en alguna de les tres mides deixem de intentar dibuixar.
         If Val(TextBox1.Text) = 0 Or Val(TextBox2.Text) = 0 Or Val(TextBox3.Text) = 0 _
@@ -70,7 +72,7 @@ Public Class FrmSecGenerica
 
             ' Shown modeless, so the method returns at once. The fields are corrected in
             ' FrmAvis6_FormClosing.
-            Me.FrmAvis6.Show()
+            If Not m_Pintant Then Me.FrmAvis6.Show()
 
         Else
             'Faig l'escalat ja que el DE és prou gran per fer l'escalat.
@@ -396,6 +398,16 @@ PuntFinal:
         Me.Show()
         Me.DibuixarGenerica()
 
+    End Sub
+
+    ''' <summary>
+    ''' On Mono the drawing made in Load is wiped when the form is first painted, and nothing else
+    ''' repaints it, so every Paint draws the section again, without warnings.
+    ''' </summary>
+    Private Sub FrmSecGenerica_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        m_Pintant = True
+        Me.DibuixarGenerica()
+        m_Pintant = False
     End Sub
 
 #End Region

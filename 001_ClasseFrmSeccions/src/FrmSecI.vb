@@ -3,7 +3,8 @@ Imports System.Drawing.Drawing2D
 Public Class FrmSecI
     ''' <summary>
     ''' Each m_DadaN holds Val(TextBoxN.Text) as stored by the last DibuixarI call that got past the
-    ''' zero test. There is no m_Dada8 because TextBox8 holds the section name.
+    ''' zero test, or by Button1_Click before it checks them. There is no m_Dada8 because TextBox8
+    ''' holds the section name.
     ''' </summary>
     Public m_Dada1 As Double
     Public m_Dada2 As Double
@@ -21,6 +22,8 @@ Public Class FrmSecI
     Public m_EsAcceptat As Boolean = False
     Public m_Cancelat As Boolean = False
     Public m_EstemEditantI As Boolean = False
+    'Cert mentre el Paint redibuixa: llavors no s'obre cap avís
+    Private m_Pintant As Boolean = False
 
 #Region "Access to"
     'rapid access to FrmAvis4
@@ -38,8 +41,8 @@ Public Class FrmSecI
 
     ''' <summary>
     ''' Checks the input boxes and shows a warning for the first rule broken. Otherwise it redraws
-    ''' the outlined, dimensioned sketch on the form. It runs on load, on Enter in any box, and
-    ''' after a warning form is disposed.
+    ''' the outlined, dimensioned sketch on the form. It runs on load, on Enter in any box, after a
+    ''' warning form is disposed, and on every Paint (then without warnings).
     ''' </summary>
     Public Sub DibuixarI()
         Dim A, B, D, E, F, G, H, I, J, S As Double 'lletres que representen les dimensions en la figura normalitzada
@@ -49,7 +52,7 @@ Public Class FrmSecI
         ' A new FrmAvis4 is made on every call, even when no warning follows. Because the field is
         ' WithEvents, its FormClosing and Disposed handlers move to the new instance, and an older
         ' warning still open stops triggering them.
-        FrmAvis4 = New FrmAvis4
+        If Not m_Pintant Then FrmAvis4 = New FrmAvis4
 
         Dim FactorReduccioPerCabrerO3 As Double
 
@@ -127,15 +130,15 @@ Public Class FrmSecI
                 FrmAvis4.Dada7 = Val(TextBox7.Text)
                 FrmAvis4.Dada9 = Val(TextBox9.Text)
 
-                FrmAvis4.Show()
+                If Not m_Pintant Then FrmAvis4.Show()
 
             ElseIf m_Dada3 < 2 Or m_Dada4 < 2 Or m_Dada5 < 2 Then
                 'CANTEM LES DADIES ENTRADES, i sortim
-                FrmAvis4.Show()
+                If Not m_Pintant Then FrmAvis4.Show()
 
             ElseIf m_Dada5 > m_Dada1 Or m_Dada5 > m_Dada9 Or m_Dada2 <= m_Dada3 + m_Dada4 Then
                 'CANTEM LES DADIES ENTRADES, i sortim
-                FrmAvis4.Show()
+                If Not m_Pintant Then FrmAvis4.Show()
 
             Else 'ara dibuixem l'esquema
 
@@ -730,6 +733,16 @@ Public Class FrmSecI
         DibuixarI()
     End Sub
 
+    ''' <summary>
+    ''' On Mono the drawing made in Load is wiped when the form is first painted, and nothing else
+    ''' repaints it, so every Paint draws the section again, without warnings.
+    ''' </summary>
+    Private Sub FrmSecI_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        m_Pintant = True
+        DibuixarI()
+        m_Pintant = False
+    End Sub
+
 #Region "Dibujamos el perfil"
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         ' Chr(13) is Enter, so the sketch is redrawn on Enter only, not on every key.
@@ -801,10 +814,20 @@ Public Class FrmSecI
 #End Region
 
     ''' <summary>
-    ''' The zero test reads the boxes as they are now. The range tests read the m_Dada fields, which
-    ''' only DibuixarI stores, so they match the boxes as of the last redraw.
+    ''' The overhangs are worked out again from the widths and the web, and the m_Dada fields are
+    ''' read again from the boxes, so values typed without Enter are the ones checked and stored.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
+        TextBox6.Text = (Val(TextBox1.Text) - Val(TextBox5.Text)) / 2
+        TextBox7.Text = (Val(TextBox9.Text) - Val(TextBox5.Text)) / 2
+        m_Dada1 = Val(TextBox1.Text)
+        m_Dada2 = Val(TextBox2.Text)
+        m_Dada3 = Val(TextBox3.Text)
+        m_Dada4 = Val(TextBox4.Text)
+        m_Dada5 = Val(TextBox5.Text)
+        m_Dada6 = Val(TextBox6.Text)
+        m_Dada7 = Val(TextBox7.Text)
+        m_Dada9 = Val(TextBox9.Text)
         If Val(TextBox1.Text) = 0 Or Val(TextBox2.Text) = 0 Or Val(TextBox3.Text) = 0 Or Val(TextBox4.Text) = 0 Or Val(TextBox5.Text) = 0 Or Val(TextBox9.Text) = 0 Then
             'no has entrado data, acabamos
             FrmAvisDades = New FrmAvisDades
@@ -834,8 +857,7 @@ Public Class FrmSecI
     End Sub
 
     ''' <summary>
-    ''' Closing a form shown with Show disposes it, so this redraw follows every modeless warning. A
-    ''' form shown with ShowDialog is only hidden when closed, so it does not reach here then.
+    ''' Closing a warning disposes it, so this redraw follows every warning, modeless or modal.
     ''' </summary>
     Private Sub FrmAvis4_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles FrmAvis4.Disposed
         DibuixarI()
@@ -897,8 +919,7 @@ Public Class FrmSecI
     End Sub
 
     ''' <summary>
-    ''' FrmAvisDades is opened with ShowDialog, which hides rather than disposes it on close. This
-    ''' redraw runs only once it is actually disposed.
+    ''' FrmAvisDades is opened with ShowDialog and disposes itself on close, which runs this redraw.
     ''' </summary>
     Private Sub FrmAvisDades_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles FrmAvisDades.Disposed
         DibuixarI()

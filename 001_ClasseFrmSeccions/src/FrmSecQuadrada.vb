@@ -7,10 +7,11 @@ Imports System.Drawing.Drawing2D
 Public Class FrmSecQuadrada
     ''' <summary>
     ''' Width (TextBox1) and height (TextBox2) in cm, set only when DibuixarQuadrat gets past the
-    ''' zero check. They hold the last drawn values, which may differ from the current text, and
-    ''' Button1_Click tests them.
+    ''' zero check, and again by Button1_Click from the current text before it tests them.
     ''' </summary>
     Public m_Dada1, m_Dada2 As Double
+    'Cert mentre el Paint redibuixa: llavors no s'obre cap avís
+    Private m_Pintant As Boolean = False
     Public m_EsAcceptat As Boolean = False
     Public m_Carregat As Boolean = False
     Public m_Cancelat As Boolean = False
@@ -25,7 +26,7 @@ Public Class FrmSecQuadrada
 #Region "Dibuixar figura"
     Public Sub DibuixarQuadrat()
         ' Drawing through CreateGraphics is not kept by the form, and any repaint erases it. That
-        ' is why the handlers below redraw after each warning dialog goes away.
+        ' is why the handlers below redraw after each warning dialog goes away, and Paint redraws.
         Dim Window As Drawing.Graphics = Me.CreateGraphics
         Dim myPen, Pen, Pen2, PenVerd As System.Drawing.Pen
         Dim Xmax, Xmin, Ymin, Ymax, XMaxDibuix, YMaxDibuix As Double
@@ -61,6 +62,7 @@ Public Class FrmSecQuadrada
             ' Negative values are non-zero and end up here too. The warning is shown modeless; its
             ' FormClosing handler corrects the values and redraws.
             If m_Dada1 < 10 Or m_Dada2 < 10 Then
+                If m_Pintant Then Exit Sub
                 FrmAvis = New FrmAvis
                 FrmAvis.Show()
                 Exit Sub
@@ -315,6 +317,15 @@ Public Class FrmSecQuadrada
         Me.Show()
         DibuixarQuadrat()
     End Sub
+    ''' <summary>
+    ''' On Mono the drawing made in Load is wiped when the form is first painted, and nothing else
+    ''' repaints it, so every Paint draws the section again, without warnings.
+    ''' </summary>
+    Private Sub FrmSecQuadrada_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        m_Pintant = True
+        DibuixarQuadrat()
+        m_Pintant = False
+    End Sub
 #End Region
 #Region "Controls"
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
@@ -338,8 +349,9 @@ Public Class FrmSecQuadrada
             FrmAvisDades = New FrmAvisDades
             FrmAvisDades.ShowDialog()
         Else
-            ' Tests the values from the last redraw, so text typed without Enter or leaving the
-            ' box is checked here only by the zero test above.
+            'Comprovem el text actual, encara que no s'hagi premut Enter
+            m_Dada1 = Val(TextBox1.Text)
+            m_Dada2 = Val(TextBox2.Text)
             If m_Dada1 < 10 Or m_Dada2 < 10 Then
                 FrmAvis = New FrmAvis
                 FrmAvis.ShowDialog()

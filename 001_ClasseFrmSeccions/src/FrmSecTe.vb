@@ -7,7 +7,8 @@ Imports Clase_Seccio
 Public Class FrmSecTe
 
     ''' <summary>
-    ''' These hold the last values that passed the zero check in DibuixarTe. m_Dada1 comes from
+    ''' These hold the last values that passed the zero check in DibuixarTe, or that Button1_Click
+    ''' read from the boxes before checking them. m_Dada1 comes from
     ''' TextBox1 (flange width, horizontal), m_Dada2 from TextBox2 (total height), m_Dada3 from
     ''' TextBox3 (flange thickness) and m_Dada4 from TextBox4 (web thickness). They keep their
     ''' earlier values while any box reads as zero.
@@ -24,19 +25,22 @@ Public Class FrmSecTe
     Public m_EsAcceptat As Boolean = False
     Public m_Cancelat As Boolean = False
     Public m_EstemEditantTe As Boolean = False
+    'Cert mentre el Paint redibuixa: llavors no s'obre cap avís
+    Private m_Pintant As Boolean = False
 
 
     ''' <summary>
     ''' Validates the four sizes and draws the section straight onto the form through
     ''' CreateGraphics. Nothing drawn that way is kept, and the next repaint wipes it. So the
-    ''' drawing is redone after load, on Enter in a size box, and when a warning form is disposed.
+    ''' drawing is redone after load, on Enter in a size box, when a warning form is disposed, and on
+    ''' every Paint.
     ''' </summary>
     Sub DibuixarTe()
         Dim dibuix As Graphics = Me.CreateGraphics()
         ' A new instance is made on every call, even when no warning follows. Assigning to the
         ' WithEvents field moves the handlers to this instance, so the FrmAvis2 handlers below
         ' only see the latest one.
-        Me.FrmAvis2 = New FrmAvis2 'instancio una instancia del Form
+        If Not m_Pintant Then Me.FrmAvis2 = New FrmAvis2 'instancio una instancia del Form
         ' Val reads only a leading number and takes a period as the decimal separator. Empty or
         ' non-numeric text gives 0, and "12,5" gives 12. If any box reads 0, nothing is drawn, no
         ' warning appears, and the previous drawing stays on screen.
@@ -50,7 +54,7 @@ Public Class FrmSecTe
             ' is modeless, so this call returns at once. The correction happens in
             ' FrmAvis2_FormClosing and the redraw in FrmAvis2_Disposed.
             If m_Dada1 < 10 Or m_Dada2 < 10 Or m_Dada3 < 2 Or m_Dada4 < 2 Then
-                Me.FrmAvis2.Show()
+                If Not m_Pintant Then Me.FrmAvis2.Show()
 
             Else
 
@@ -58,7 +62,7 @@ Public Class FrmSecTe
                 ' thicker than the total height. Otherwise (Dada1 - ea)/2 or Dada2 - ep goes
                 ' negative and the outline folds over itself.
                 If m_Dada1 < m_Dada4 Or m_Dada2 < m_Dada3 Then
-                    Me.FrmAvis2.Show()
+                    If Not m_Pintant Then Me.FrmAvis2.Show()
 
                 Else
 
@@ -472,6 +476,16 @@ Public Class FrmSecTe
     End Sub
 
     ''' <summary>
+    ''' On Mono the drawing made in Load is wiped when the form is first painted, and nothing else
+    ''' repaints it, so every Paint draws the section again, without warnings.
+    ''' </summary>
+    Private Sub FrmSecTe_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        m_Pintant = True
+        DibuixarTe()
+        m_Pintant = False
+    End Sub
+
+    ''' <summary>
     ''' Only Enter redraws. Typing alone updates neither m_Dada1..4 nor the picture.
     ''' </summary>
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
@@ -501,10 +515,14 @@ Public Class FrmSecTe
 
     ''' <summary>
     ''' The checks run in order, and only the first failure warns. The form stays open until all
-    ''' pass. The zero check reads the text boxes, but the two range checks read m_Dada1..4 as left
-    ''' by the last DibuixarTe run.
+    ''' pass. m_Dada1..4 are read again from the text boxes first, so a value typed without Enter is
+    ''' checked too.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        m_Dada1 = Val(TextBox1.Text)
+        m_Dada2 = Val(TextBox2.Text)
+        m_Dada3 = Val(TextBox3.Text)
+        m_Dada4 = Val(TextBox4.Text)
 
         If Val(TextBox1.Text) = 0 Or Val(TextBox2.Text) = 0 Or Val(TextBox3.Text) = 0 Or Val(TextBox4.Text) = 0 Then
             Me.FrmAvisDades = New FrmAvisDades

@@ -10,7 +10,7 @@ Public Class FrmSecTeCartela
 
     ''' <summary>
     ''' Filled by DibuixarTeAmbCartela whenever all six boxes are non-zero, even if the values then
-    ''' fail the checks.
+    ''' fail the checks, and by Button1_Click from the boxes before it checks them.
     ''' </summary>
     Public m_Dada1 As Double    'amplada
     Public m_Dada2 As Double    'alçada
@@ -27,6 +27,7 @@ Public Class FrmSecTeCartela
     ''' read-only.
     ''' </summary>
     Public m_EstemEditantTeCartela As Boolean = False  'Per fer les comprovacions oportunes per a poder editar l'objecte al final
+    Private m_Pintant As Boolean = False    'Cert mentre el Paint redibuixa: llavors no s'obre cap avís
 
     ''' <summary>
     ''' Each New assigned to one of these fields moves its handlers to the new instance. A warning
@@ -50,13 +51,14 @@ Public Class FrmSecTeCartela
         Dim dada5 As Double
         Dim dada6 As Double
 
-        ' CreateGraphics draws straight onto the form surface, not into PictureBox1, and nothing
-        ' repaints it. Anything that makes the form repaint erases the section until this method
-        ' runs again. Child controls sit above this surface and hide whatever is drawn under them.
+        ' CreateGraphics draws straight onto the form surface, not into PictureBox1, and is not
+        ' kept. Anything that makes the form repaint erases the section until this method runs
+        ' again, which the Paint handler does. Child controls sit above this surface and hide
+        ' whatever is drawn under them.
         Dim objGraphics As Graphics = CreateGraphics()   'Crear l'objecte gràfic
         ' A new warning form is created on every call, even when nothing is wrong, and assigning
         ' it moves the WithEvents handlers to this instance.
-        FrmAvis3 = New FrmAvis3
+        If Not m_Pintant Then FrmAvis3 = New FrmAvis3
 
         ' Val gives 0 for empty or non-numeric text, so any such box makes this method do nothing.
         ' There is no warning and no clear, and the previous drawing and m_Dada values stay as
@@ -86,7 +88,7 @@ Public Class FrmSecTeCartela
                 ' Shown modeless, so closing it raises FormClosing, which corrects one value, and
                 ' then Disposed, which calls this method again. Each round repairs the first
                 ' failing rule, so several bad values take several warnings.
-                FrmAvis3.Show()
+                If Not m_Pintant Then FrmAvis3.Show()
             ElseIf m_Dada2 < m_Dada3 + m_Dada4 Then
                 FrmAvis3.Dada1 = Val(TextBox1.Text) 'Amplada
                 FrmAvis3.Dada2 = Val(TextBox2.Text) 'Alçada
@@ -94,7 +96,7 @@ Public Class FrmSecTeCartela
                 FrmAvis3.Dada4 = Val(TextBox4.Text) 'Espessor àla inferior
                 FrmAvis3.Dada5 = Val(TextBox5.Text) 'Espessor ànima
                 FrmAvis3.Dada6 = Val(TextBox6.Text) 'Vol àla inferior
-                FrmAvis3.Show()
+                If Not m_Pintant Then FrmAvis3.Show()
             ElseIf m_Dada1 < (m_Dada5 + 2 * m_Dada6) Then
                 FrmAvis3.Dada1 = Val(TextBox1.Text) 'Amplada
                 FrmAvis3.Dada2 = Val(TextBox2.Text) 'Alçada
@@ -102,7 +104,7 @@ Public Class FrmSecTeCartela
                 FrmAvis3.Dada4 = Val(TextBox4.Text) 'Espessor àla inferior
                 FrmAvis3.Dada5 = Val(TextBox5.Text) 'Espessor ànima
                 FrmAvis3.Dada6 = Val(TextBox6.Text) 'Vol àla inferior
-                FrmAvis3.Show()
+                If Not m_Pintant Then FrmAvis3.Show()
             Else
                 dada1 = m_Dada1 'Amplada
                 dada2 = m_Dada2 'Alçada
@@ -618,26 +620,40 @@ Public Class FrmSecTeCartela
     End Sub
 
     ''' <summary>
-    ''' Accepts only when every box is non-zero, the last drawn values pass the same rules as the
+    ''' On Mono the drawing made in Load is wiped when the form is first painted, and nothing else
+    ''' repaints it, so every Paint draws the section again, without warnings.
+    ''' </summary>
+    Private Sub FrmSecTeCartela_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        m_Pintant = True
+        DibuixarTeAmbCartela()
+        m_Pintant = False
+    End Sub
+
+    ''' <summary>
+    ''' Accepts only when every box is non-zero, the values in the boxes pass the same rules as the
     ''' drawing, and a name is present. Each failure shows its own warning modally and keeps the
     ''' form open.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Acceptem la secció
+        'Comprovem el text actual, encara que no s'hagi premut Enter
+        m_Dada1 = Val(TextBox1.Text)
+        m_Dada2 = Val(TextBox2.Text)
+        m_Dada3 = Val(TextBox3.Text)
+        m_Dada4 = Val(TextBox4.Text)
+        m_Dada5 = Val(TextBox5.Text)
+        m_Dada6 = Val(TextBox6.Text)
 
         If Val(TextBox1.Text) = 0 Or Val(TextBox2.Text) = 0 Or Val(TextBox3.Text) = 0 _
             Or Val(TextBox4.Text) = 0 Or Val(TextBox5.Text) = 0 Or Val(TextBox6.Text) = 0 Then
             'quan falta alguna dada
             FrmAvisDades = New FrmAvisDades
-            ' Shown modally, so closing hides this instance rather than disposing it. Its
-            ' FormClosing correction runs on close, but its Disposed redraw runs only when the
-            ' instance is disposed.
+            ' Shown modally. Closing it runs its FormClosing correction, and the warning then
+            ' disposes itself, which runs the Disposed redraw.
             FrmAvisDades.ShowDialog()
         ElseIf m_Dada1 < 10 Or m_Dada2 < 10 Or m_Dada3 < 2 Or m_Dada4 < 2 Or m_Dada5 < 2 Or m_Dada6 < 2 Then
             'Si les mides es tan petites que no es pot fer la secció
             FrmAvis3 = New FrmAvis3
-            ' From here the checks read m_Dada1..6 as last set by DibuixarTeAmbCartela. An edit
-            ' not followed by Enter is checked here only for being zero.
             FrmAvis3.ShowDialog()
         ElseIf m_Dada2 < m_Dada3 + m_Dada4 Then
             'Si l'alçada és més petita que la suma dels espessors

@@ -232,9 +232,9 @@ Public Class FrmSeccions
             'Omplim els TextBox amb les dades entrades prèviament
             FrmSecGenerica.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5
             FrmSecGenerica.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K6
-            FrmSecGenerica.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2
-            FrmSecGenerica.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3
-            FrmSecGenerica.TextBox5.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4
+            FrmSecGenerica.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3
+            FrmSecGenerica.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4
+            FrmSecGenerica.TextBox5.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2
             FrmSecGenerica.TextBox7.Text = TreeView1.SelectedNode.Text
             'Definim la variable de valor Boolean segons la variable és gestionada de Segona Mà o de Primera Mà
             FrmSecGenerica.m_EstemEditantGenerica = m_EstemEditant
@@ -249,6 +249,8 @@ Public Class FrmSeccions
         ' below run before the call returns. The detail boxes are cleared because they still show
         ' the previously clicked section.
         FrmSecQuadrada = New FrmSecQuadrada
+        'Afegim una secció nova: ja no estem editant
+        m_EstemEditant = False
 
         'Esborrem la informació de les caixes de text
         TextBox1.Text = Nothing
@@ -264,6 +266,7 @@ Public Class FrmSeccions
         ' Same as the rectangular button: the form is modal, and the tree is rebuilt by its
         ' closing handlers before ShowDialog returns.
         FrmSecTe = New FrmSecTe
+        m_EstemEditant = False
         'Esborrem la informació de les caixes de text
         TextBox1.Text = Nothing
         TextBox2.Text = Nothing
@@ -275,6 +278,7 @@ Public Class FrmSeccions
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         ' Same as the rectangular button, for the T section with a haunch.
         FrmSecTeCartela = New FrmSecTeCartela
+        m_EstemEditant = False
 
         'Esborrem la informació de les caixes de text
         TextBox1.Text = Nothing
@@ -287,6 +291,7 @@ Public Class FrmSeccions
     End Sub
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         FrmSecI = New FrmSecI
+        m_EstemEditant = False
 
         'Esborrem la informació de les caixes de text
         TextBox1.Text = Nothing
@@ -300,6 +305,7 @@ Public Class FrmSeccions
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' Same as the rectangular button, for the circular section.
         FrmSecCircular = New FrmSecCircular
+        m_EstemEditant = False
 
         'Esborrem la informació de les caixes de text
         TextBox1.Text = Nothing
@@ -313,6 +319,7 @@ Public Class FrmSeccions
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         ' Same as the rectangular button, for the generic section.
         FrmSecGenerica = New FrmSecGenerica
+        m_EstemEditant = False
 
         'Esborrem la informació de les caixes de text
         TextBox1.Text = Nothing
@@ -439,11 +446,11 @@ Public Class FrmSeccions
 
     ''' <summary>
     ''' Runs after FormClosing. That handler empties the tree whenever sections exist but only
-    ''' refills it when the form was accepted, so the tree is refilled here when the form reports
-    ''' m_Cancelat.
+    ''' refills it when the form was accepted, so the tree is refilled here whenever it was not
+    ''' (Cancelar or the window's close box).
     ''' </summary>
     Private Sub FrmSecQuadrada_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles FrmSecQuadrada.FormClosed
-        If FrmSecQuadrada.m_Cancelat Then
+        If Not FrmSecQuadrada.m_EsAcceptat Then
             ActualitzarTreeview()
         Else
         End If
@@ -581,10 +588,10 @@ Public Class FrmSeccions
     End Sub
     ''' <summary>
     ''' Same as FrmSecQuadrada_FormClosed: refills the tree emptied by the closing handler when the
-    ''' form reports m_Cancelat.
+    ''' form was not accepted.
     ''' </summary>
     Private Sub FrmSecTe_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles FrmSecTe.FormClosed
-        If FrmSecTe.m_Cancelat Then
+        If Not FrmSecTe.m_EsAcceptat Then
             ActualitzarTreeview()
         Else
         End If
@@ -716,7 +723,7 @@ Public Class FrmSeccions
     ''' Same as FrmSecQuadrada_FormClosed, for the T section with a haunch.
     ''' </summary>
     Private Sub FrmSecTeCartela_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles FrmSecTeCartela.FormClosed
-        If FrmSecTeCartela.m_Cancelat Then
+        If Not FrmSecTeCartela.m_EsAcceptat Then
             ActualitzarTreeview()
         Else
         End If
@@ -853,7 +860,7 @@ Public Class FrmSeccions
 
     End Sub
     Private Sub FrmSecI_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles FrmSecI.FormClosed
-        If FrmSecI.m_Cancelat Then
+        If Not FrmSecI.m_EsAcceptat Then
             ActualitzarTreeview()
         Else
         End If
@@ -1098,7 +1105,7 @@ Public Class FrmSeccions
     ''' Same as FrmSecQuadrada_FormClosed, for the circular section.
     ''' </summary>
     Private Sub FrmSecCircular_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles FrmSecCircular.FormClosed
-        If FrmSecCircular.m_Cancelat Then
+        If Not FrmSecCircular.m_EsAcceptat Then
             ActualitzarTreeview()
         Else
         End If
@@ -1107,7 +1114,7 @@ Public Class FrmSeccions
     ''' Same as FrmSecQuadrada_FormClosed, for the generic section.
     ''' </summary>
     Private Sub FrmSecGenerica_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles FrmSecGenerica.FormClosed
-        If FrmSecGenerica.m_Cancelat Then
+        If Not FrmSecGenerica.m_EsAcceptat Then
             ActualitzarTreeview()
         Else
         End If
@@ -1196,7 +1203,7 @@ Public Class FrmSeccions
                 InerciaY = Val(FrmSecGenerica.TextBox3.Text)
                 InerciaZ = Val(FrmSecGenerica.TextBox4.Text)
                 Cdg = Val(FrmSecGenerica.TextBox5.Text)
-                AfegirSeccioGenerica(NomSeccio, InerciaY, InerciaZ, Cdg, Area, Perimetre)
+                AfegirSeccioGenerica(NomSeccio, Cdg, InerciaY, InerciaZ, Area, Perimetre)
                 ActualitzarTreeview()
                 Exit Sub
             Else
@@ -1214,7 +1221,7 @@ Public Class FrmSeccions
                         InerciaY = Val(FrmSecGenerica.TextBox3.Text)
                         InerciaZ = Val(FrmSecGenerica.TextBox4.Text)
                         Cdg = Val(FrmSecGenerica.TextBox5.Text)
-                        DefinirSeccioComGenerica(j, NomSeccio, InerciaY, InerciaZ, Cdg, Area, Perimetre)
+                        DefinirSeccioComGenerica(j, NomSeccio, Cdg, InerciaY, InerciaZ, Area, Perimetre)
                         ActualitzarTreeview()
                         Exit Sub
                     End If
@@ -1227,7 +1234,7 @@ Public Class FrmSeccions
                 InerciaY = Val(FrmSecGenerica.TextBox3.Text)
                 InerciaZ = Val(FrmSecGenerica.TextBox4.Text)
                 Cdg = Val(FrmSecGenerica.TextBox5.Text)
-                AfegirSeccioGenerica(NomSeccio, InerciaY, InerciaZ, Cdg, Area, Perimetre)
+                AfegirSeccioGenerica(NomSeccio, Cdg, InerciaY, InerciaZ, Area, Perimetre)
                 ActualitzarTreeview()
             End If
         Else
