@@ -1305,8 +1305,8 @@ Public Class CTendo
         ' Each tram covers the rows from IdxInici to the last row with X at or below its
         ' accumulated length, so grid X must be measured from the beam start. A boundary row is
         ' computed for both trams, and the later tram's value is kept. The last tram runs to the
-        ' final row. Area, perimeter and centroid height are divided by 100² and 100; the inertia
-        ' is used as given.
+        ' final row. Area, perimeter, centroid height and inertia are converted from cm to m
+        ' (divided by 100², 100, 100 and 100⁴).
         For IdxTram = 0 To NumTrams - 1
 
             'Mòdul d'elasticitat de l'armadura activa
@@ -1345,8 +1345,8 @@ Public Class CTendo
             'Coeficient de relaxació de l'acer
             CoefRelaxacio = CDbl(CoeficientRelaxacioAcer)
 
-            'La inèrcia o segon moment de la secció respecte del CDG entorn de l'eix Z, que és horitzontal.
-            Inercia = CDbl(Trams.EntrarDinsDelComponentDeLaColeccio(IdxTram).Seccio.InerciaZ)
+            'La inèrcia o segon moment de la secció respecte del CDG entorn de l'eix horitzontal (InerciaY de Clase_Seccio).
+            Inercia = CDbl(Trams.EntrarDinsDelComponentDeLaColeccio(IdxTram).Seccio.InerciaY / (100 ^ 4))
 
             'Coeficient d'envelliment
             CoefEnvelliment = CDbl(CoeficientEnvelliment)
