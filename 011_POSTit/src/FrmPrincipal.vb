@@ -232,7 +232,7 @@ Partial Public Class FrmPrincipal
     End Sub
 
     ''' <summary>
-    ''' Removes the last span; removing a row from the bound grid deletes its DataRow. With 2 nodes
+    ''' Removes the last span by deleting its DataRow, which the bound grid then drops. With 2 nodes
     ''' or fewer no span is left, so all nodes go and the node grid is hidden. Otherwise only the
     ''' last node goes: 3 nodes for 2 spans become 2 nodes for 1.
     ''' </summary>
@@ -248,16 +248,16 @@ Partial Public Class FrmPrincipal
 
             If Files1 = 0 Then
             Else
-                .Rows.RemoveAt(Files1 - 1)
+                Me.DataSet11.Trams.Rows(Files1 - 1).Delete()
                 If Me.DataSet11.HasChanges Then OleDbDataAdapter1.Update(Me.DataSet11)
 
                 If Files2 <= 2 Then
                     For Fila = Files2 - 1 To 0 Step -1
-                        Me.DataGridView4.Rows.RemoveAt(Fila)
+                        Me.DataSet21.Nusos.Rows(Fila).Delete()
                     Next Fila
                     Me.DataGridView4.Hide()
                 Else
-                    Me.DataGridView4.Rows.RemoveAt(Files2 - 1)
+                    Me.DataSet21.Nusos.Rows(Files2 - 1).Delete()
                 End If
 
                 If Me.DataSet21.HasChanges Then OleDbDataAdapter2.Update(Me.DataSet21)
@@ -560,6 +560,9 @@ Partial Public Class FrmPrincipal
         ' Together with m_FrmMaterialsAcceptat, this enables the span buttons in
         ' FrmPrincipal_Activated.
         If FrmSeccions.m_TotAcceptat Then m_FrmSeccionsAcceptat = True
+        ' Without a window manager (xvfb-run) Mono raises no Activated, so the span buttons are
+        ' enabled here as well.
+        FrmPrincipal_Activated(Me, e)
 
 
     End Sub
@@ -638,6 +641,9 @@ Partial Public Class FrmPrincipal
         End If
 
         If FrmMaterials.m_TotEstaAcceptat Then m_FrmMaterialsAcceptat = True
+        ' Without a window manager (xvfb-run) Mono raises no Activated, so the span buttons are
+        ' enabled here as well.
+        FrmPrincipal_Activated(Me, e)
 
     End Sub
 
@@ -988,6 +994,14 @@ Partial Public Class FrmPrincipal
         m_TotObert = True
     End Sub
 
+    ''' <summary>
+    ''' The beam is drawn through CreateGraphics, which keeps nothing, so it is drawn again on every
+    ''' repaint while this form is the one being drawn on.
+    ''' </summary>
+    Private Sub FrmPrincipal_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        If m_FormulariPrincipalActivat AndAlso Trams IsNot Nothing AndAlso Trams.ComptarNumeroDeTrams > 0 Then DibuixarTot(Trams)
+    End Sub
+
     Private Sub OpcionsDeProgramaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpcionsDeProgramaToolStripMenuItem.Click
         FrmDadesPrograma = New FrmDadesPrograma
         FrmDadesPrograma.ShowDialog()
@@ -1003,7 +1017,9 @@ Partial Public Class FrmPrincipal
             FrmMaterials.Text = "WinPOST - MATERIALS"
             FrmMaterials.ShowDialog()
         Else
-            Me.Close()
+            ' Mono ignores a Close made while the form is still loading, so it is posted to run
+            ' once the form is up.
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End If
     End Sub
 

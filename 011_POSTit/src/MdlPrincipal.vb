@@ -188,7 +188,7 @@ Module MdlPrincipal
         Next
     End Sub
     ''' <summary>
-    ''' Same pattern for passive steel, with dummy materials built from eleven arguments of 1.
+    ''' Same pattern for passive steel, with dummy materials built from twelve arguments of 1.
     ''' </summary>
     Sub AssignarColeccioDeAcerPassiu(ByVal ColeccioAcerPassiuAAssignar As ClasseAcerPassiu.CColAcerPassiu, ByVal ColeccioAcerPassiuARebre As ClasseAcerPassiu.CColAcerPassiu)
         Dim i As Integer
@@ -200,7 +200,7 @@ Module MdlPrincipal
             ColeccioAcerPassiuARebre.EsborrarMaterial(i)
         Next
         For i = 0 To NumeroAcerPassiuAAssignarAlConjunt - 1
-            ColeccioAcerPassiuARebre.DefinirMaterial(1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
+            ColeccioAcerPassiuARebre.DefinirMaterial(1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
         Next
         For i = 0 To NumeroAcerPassiuAAssignarAlConjunt - 1
             ColeccioAcerPassiuARebre.EntrarDinsDelComponentDeLaColeccio(i).NomAcerPassiu = ColeccioAcerPassiuAAssignar.EntrarDinsDelComponentDeLaColeccio(i).NomAcerPassiu
@@ -719,7 +719,7 @@ Module MdlPrincipal
         DibuixarTraçatDelsTendons()
     End Sub
     ''' <summary>
-    ''' Removes rows from the last one down so the indices stay valid while deleting.
+    ''' Deletes the DataRows behind the grid, from the last one down; the bound grid drops them.
     ''' </summary>
     Sub EsborrarFilesDelDataGridView2()
         Dim i As Integer
@@ -732,7 +732,7 @@ Module MdlPrincipal
         End If
 
         For i = NumeroDeFiles - 1 To 0 Step -1
-            FrmTendons.DataGridView2.Rows.RemoveAt(i)
+            FrmTendons.DataSet31.Punts.Rows(i).Delete()
         Next
 
     End Sub

@@ -1,0 +1,1 @@
+CREATE TABLE `Nusos` (`Nus` SMALLINT NOT NULL PRIMARY KEY, `Tipus` VARCHAR(50), `Material` VARCHAR(50), `SeccióPilarInferior` VARCHAR(50), `LongitudPilarInferior` DOUBLE, `SeccióPilarSuperior` VARCHAR(50), `LongitudPilarSuperior` DOUBLE);

@@ -1,0 +1,1 @@
+CREATE TABLE `Punts` (`Punt` SMALLINT NOT NULL PRIMARY KEY, `TramPertany` INTEGER, `CoordX` DOUBLE, `CoordZ` DOUBLE, `DistanciaTanPerCent` DOUBLE, `DistanciaEixosGlobals` DOUBLE, `DistPuntInflexio` DOUBLE, `Pendent` DOUBLE);

@@ -1,0 +1,1 @@
+CREATE TABLE `Trams` (`Tram` SMALLINT NOT NULL PRIMARY KEY, `Longitud` DOUBLE, `Material` VARCHAR(50), `Secció` VARCHAR(50), `PesPropi` DOUBLE, `Scu` DOUBLE);
