@@ -30,7 +30,8 @@ Public Class TramsTests
         Dim Rellotge As New Timer With {.Interval = 50}
         AddHandler Rellotge.Tick, AddressOf ContestarDialegs
         Rellotge.Start()
-        Frm.Show()
+        ' Leaving at the start closes the window, as it does when SplashScreen1 shows it modally.
+        If Sortir Then Frm.ShowDialog() Else Frm.Show()
         Dim Limit As Date = Now.AddSeconds(10)
         Do While Not If(Sortir, Not Frm.Visible, Vistos.Count = 3) AndAlso Now < Limit
             Application.DoEvents()
