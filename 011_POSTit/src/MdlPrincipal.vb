@@ -1316,14 +1316,19 @@ Module MdlPrincipal
     End Sub
     ''' <summary>
     ''' Opens the manual with the program associated with .pdf files. Process.Start throws if the
-    ''' file is missing or no program is associated.
+    ''' file is missing or no program is associated. Mono opens no document itself, so on Linux
+    ''' the file is handed to the desktop's opener, xdg-open.
     ''' </summary>
     Sub ObrirPDF()
         Dim PdfManual As String
         Dim Manual As Process
 
-        PdfManual = My.Application.Info.DirectoryPath & "\Resources\ManualUsuari.pdf"
-        Manual = System.Diagnostics.Process.Start(PdfManual)
+        PdfManual = IO.Path.Combine(My.Application.Info.DirectoryPath, "Resources", "ManualUsuari.pdf")
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Manual = System.Diagnostics.Process.Start("xdg-open", """" & PdfManual & """")
+        Else
+            Manual = System.Diagnostics.Process.Start(PdfManual)
+        End If
 
     End Sub
 End Module
