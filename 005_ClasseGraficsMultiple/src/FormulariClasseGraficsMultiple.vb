@@ -366,8 +366,8 @@ Public Class FormulariClasseGraficsMultiple
     ''' size and position is a fraction of them.
     ''' </summary>
     Public Sub DibuixarMatriu(ByVal AmplePantalla As Double, ByVal AlçadaPantalla As Double)
-        ' Drawing done through CreateGraphics is not kept by the form; a repaint erases it until
-        ' this method runs again.
+        ' Drawing done through CreateGraphics is not kept by the form; the Paint handler runs
+        ' this method again at the last size after a repaint.
         Dim g As Graphics = Me.CreateGraphics 'crea un objecte grafic on s'hi refereix directament G
         Dim formatdivisions As System.Drawing.StringFormat
         Dim formatnombres As StringFormat
@@ -483,6 +483,8 @@ Public Class FormulariClasseGraficsMultiple
 
         AmplitudX = XPuntMesGran - XPuntMesPetit
         AmplitudY = YPuntMesGran - YPuntMesPetit
+        'una serie constant no te amplitud: l'eixamplem una unitat per banda
+        If AmplitudY = 0 Then YPuntMesGran = YPuntMesGran + 1 : YPuntMesPetit = YPuntMesPetit - 1 : AmplitudY = 2
 
         ' Data span the plot box must cover so the data fill only the inner fraction of it. With
         ' AmplitudY = 8 and an inner fraction of 0.8 this is 10.
@@ -490,8 +492,8 @@ Public Class FormulariClasseGraficsMultiple
         PasEnPixelsX = AmplitudX / m_MargeHoritzontalQueOcupaElGraficDinsDelRequadreDeDibuix
 
         ' Data span across the whole window: the box span divided by the fraction of the window
-        ' the box takes. Continuing the example, 10 / 0.8 = 12.5. A table whose X or Y values are
-        ' all equal gives 0 here, and the transforms then divide by zero.
+        ' the box takes. Continuing the example, 10 / 0.8 = 12.5. A table whose X values are all
+        ' equal gives 0 here, and the transforms then divide by zero.
         BASETOTAL = PasEnPixelsX / m_MargeHoritzontalQueOcupaElRecuadreDelGrafic
         ALÇADATOTAL = PasEnPixelsY / m_MargeVerticalQueOcupaElRecuadreDelGrafic
 
@@ -585,7 +587,7 @@ Public Class FormulariClasseGraficsMultiple
             PosicioEsquerraDeLeixYPrima = TransformarXenXprima(0, XAbsolutMaxima, XAbsolut, Ample)
 
 
-            If PasXR1 + Pas >= YPuntMesPetit Then g.DrawLine(m_LlapisLiniesXZeroIYZero, PosicioEsquerraDeLeixYPrima, PosicioInferiorDeLeixXPrima, PosicioEsquerraDeLeixYPrima, PosicioSuperiorDeLeixXPrima)
+            If PasXR1 + Pas >= XPuntMesPetit Then g.DrawLine(m_LlapisLiniesXZeroIYZero, PosicioEsquerraDeLeixYPrima, PosicioInferiorDeLeixXPrima, PosicioEsquerraDeLeixYPrima, PosicioSuperiorDeLeixXPrima)
 
             b = b + 1
             PasXR1 = b * Pas
@@ -944,6 +946,11 @@ Public Class FormulariClasseGraficsMultiple
     ''' Left and right buttons both redraw; the middle button does nothing. Width and Height are the
     ''' form's outer size, borders and caption included.
     ''' </summary>
+    'quan el formulari es torna a pintar (Mono esborra el que s'ha dibuixat), tornem a dibuixar el grafic
+    Private Sub FormulariClasseGraficsMultiple_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        If Ample > 0 And Alçada > 0 Then DibuixarMatriu(Ample, Alçada)
+    End Sub
+
     Private Sub ClasseGrafics_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseClick
         If e.Button = MouseButtons.Right Then
             DibuixarMatriu(Me.Width, Me.Height)

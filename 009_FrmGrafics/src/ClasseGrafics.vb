@@ -438,8 +438,7 @@ Public Class ClasseGrafics
         Dim Grafic As System.Drawing.Graphics
         ' Draws the whole chart for a window of AmplePantalla by AlçadaPantalla pixels. Every
         ' font, pen, brush, title and fraction property must be set first. Drawing goes through
-        ' CreateGraphics, not a Paint handler, so anything that repaints the form wipes the chart
-        ' until this method runs again.
+        ' CreateGraphics; the Paint handler draws it again at the last size after a repaint.
         Grafic = Me.CreateGraphics()
 
         'creem el alineador
@@ -491,6 +490,8 @@ Public Class ClasseGrafics
         'Amplitud total
         AmplitudX = XPuntMesGran - XPuntMesPetit
         AmplitudY = YPuntMesGran - YPuntMesPetit
+        'una serie constant no te amplitud: l'eixamplem una unitat per banda
+        If AmplitudY = 0 Then YPuntMesGran = YPuntMesGran + 1 : YPuntMesPetit = YPuntMesPetit - 1 : AmplitudY = 2
 
         'obtenim tan per U del punt reservat avall i a sota
         Dim AmplitudTotalEnTanPerUEnY = AmplitudY / m_MargeVerticalQueOcupaElGraficDinsDelRequadreDeDibuix
@@ -603,7 +604,7 @@ Public Class ClasseGrafics
             YprimaFinalEnEixY = TransformarYenYprima(YAbsolut + (ALÇADATOTAL - ALÇADATOTAL * c), YAbsolutMaxima, YAbsolut, Alçada)
             'definim la x prima de la linia
             XprimaEixY = TransformarXenXprima(0, XAbsolutMaxima, XAbsolut, Ample)
-            If PosicioLiniaX + SalädoX >= YPuntMesPetit Then Grafic.DrawLine(m_LlapisLiniesXZeroIYZero, CSng(XprimaEixY), CSng(YprimaSuperior), CSng(XprimaEixY), CSng(YprimaFinalEnEixY))
+            If PosicioLiniaX + SalädoX >= XPuntMesPetit Then Grafic.DrawLine(m_LlapisLiniesXZeroIYZero, CSng(XprimaEixY), CSng(YprimaSuperior), CSng(XprimaEixY), CSng(YprimaFinalEnEixY))
             NumLiniaX = NumLiniaX + 1
             PosicioLiniaX = NumLiniaX * SalädoX
         Loop
@@ -1010,7 +1011,9 @@ Public Class ClasseGrafics
                 Dim bbl As Double
 
                 'determinem el nombre de xifres de l'expressio
-                If Abs(YPuntInterpolat) < 0 Then
+                If YPuntInterpolat = 0 Then
+                    bbl = 1
+                ElseIf Abs(YPuntInterpolat) < 0 Then
                     YPuntInterpolat = 1 / YPuntInterpolat
                     bbl = System.Math.Log10(Abs(YPuntInterpolat))
                 Else
@@ -1212,7 +1215,9 @@ Public Class ClasseGrafics
             Dim bbl As Double
 
             'determinem el nombre de xifres de l'expressio
-            If Abs(YPuntInterpolat) < 0 Then
+            If YPuntInterpolat = 0 Then
+                bbl = 1
+            ElseIf Abs(YPuntInterpolat) < 0 Then
                 YPuntInterpolat = 1 / YPuntInterpolat
                 bbl = System.Math.Log10(Abs(YPuntInterpolat))
             Else
@@ -1356,6 +1361,11 @@ Public Class ClasseGrafics
     End Sub
 
     '-------------------------------------------------------------------------------------------------------
+
+    'quan el formulari es torna a pintar (Mono esborra el que s'ha dibuixat), tornem a dibuixar el grafic
+    Private Sub ClasseGrafics_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        If Ample > 0 And Alçada > 0 Then DibuixarMatriu(Ample, Alçada)
+    End Sub
 
     Private Sub VeureGràficToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VeureGràficToolStripMenuItem.Click
         DibuixarMatriu(Me.Width, Me.Height)
