@@ -483,8 +483,8 @@ Public Class FormulariClasseGraficsMultiple
 
         AmplitudX = XPuntMesGran - XPuntMesPetit
         AmplitudY = YPuntMesGran - YPuntMesPetit
-        'una serie constant no te amplitud: l'eixamplem una unitat per banda
-        If AmplitudY = 0 Then YPuntMesGran = YPuntMesGran + 1 : YPuntMesPetit = YPuntMesPetit - 1 : AmplitudY = 2
+        'una serie constant (tambe si nomes hi ha diferencies d'arrodoniment) no te amplitud: l'eixamplem una unitat per banda
+        If AmplitudY <= 0.000000001 * Math.Max(Math.Abs(YPuntMesGran), Math.Abs(YPuntMesPetit)) Then YPuntMesGran = YPuntMesGran + 1 : YPuntMesPetit = YPuntMesPetit - 1 : AmplitudY = 2
 
         ' Data span the plot box must cover so the data fill only the inner fraction of it. With
         ' AmplitudY = 8 and an inner fraction of 0.8 this is 10.

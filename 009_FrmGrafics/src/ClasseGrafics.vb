@@ -490,8 +490,8 @@ Public Class ClasseGrafics
         'Amplitud total
         AmplitudX = XPuntMesGran - XPuntMesPetit
         AmplitudY = YPuntMesGran - YPuntMesPetit
-        'una serie constant no te amplitud: l'eixamplem una unitat per banda
-        If AmplitudY = 0 Then YPuntMesGran = YPuntMesGran + 1 : YPuntMesPetit = YPuntMesPetit - 1 : AmplitudY = 2
+        'una serie constant (tambe si nomes hi ha diferencies d'arrodoniment) no te amplitud: l'eixamplem una unitat per banda
+        If AmplitudY <= 0.000000001 * Math.Max(Math.Abs(YPuntMesGran), Math.Abs(YPuntMesPetit)) Then YPuntMesGran = YPuntMesGran + 1 : YPuntMesPetit = YPuntMesPetit - 1 : AmplitudY = 2
 
         'obtenim tan per U del punt reservat avall i a sota
         Dim AmplitudTotalEnTanPerUEnY = AmplitudY / m_MargeVerticalQueOcupaElGraficDinsDelRequadreDeDibuix

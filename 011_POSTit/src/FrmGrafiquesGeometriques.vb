@@ -16,11 +16,13 @@ Public Class FrmGrafiquesGeometriques
     Public MatriuDeCurvatures(1, 1) As Double
 
     ''' <summary>
-    ''' The charts are separate top-level windows, so closing this form does not close them.
+    ''' The charts are separate top-level windows, so closing this form does not close them. They are
+    ''' disposed: Mono ignores Close on a form while another, modal, form is the active one (this
+    ''' dialog, when the user closes it), and a chart left on screen would then be clicked.
     ''' </summary>
     Private Sub FrmGrafiquesGeometriques_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Grafic1.Close()
-        Me.Grafic2.Close()
+        Me.Grafic1.Dispose()
+        Me.Grafic2.Dispose()
     End Sub
 
     ''' <summary>

@@ -104,14 +104,15 @@ Public Class FrmTendons
         OleDbDataAdapter1.Fill(DataSet31)
 
         ' Button7, Button1 and Button2 sit 80 pixels apart, ending at 0.91 of the width. For a
-        ' width of 750 they land at X = 522, 602 and 682.
+        ' width of 750 they land at X = 522, 602 and 682. Like the other controls of Panel1, their Y
+        ' is measured from the top of the panel.
         LOC1.X = CInt(0.91 * Ample - 80)
-        LOC1.Y = CInt(RemYmedY.Y + 0.385 * Alt)
+        LOC1.Y = CInt(0.385 * Alt)
 
         Button1.Location = LOC1
 
         LOC2.X = CInt(0.91 * Ample)
-        LOC2.Y = CInt(RemYmedY.Y + 0.385 * Alt)
+        LOC2.Y = CInt(0.385 * Alt)
 
         Button2.Location = LOC2
 
@@ -139,7 +140,7 @@ Public Class FrmTendons
         RadioButton3.Location = LOC5
 
         LOC7.X = LOC1.X - 80
-        LOC7.Y = CInt(RemYmedY.Y + 0.385 * Alt)
+        LOC7.Y = CInt(0.385 * Alt)
 
         Button7.Location = LOC7
 
@@ -225,6 +226,20 @@ Public Class FrmTendons
 
     End Sub
 
+    ''' <summary>
+    ''' As in FrmPrincipal, the dialog's collections are copied back only when it was accepted, so
+    ''' that a steel added here can be chosen in the post-tensioning data.
+    ''' </summary>
+    Private Sub FrmMaterials_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles FrmMaterials.FormClosing
+
+        If FrmMaterials.m_TotEstaAcceptat Then
+            AssignarColeccioDeFormigons(FrmMaterials.ClasseFormigo, ClasseFormigo)
+            AssignarColeccioDeAcerActius(FrmMaterials.ClasseAcerActiu, ClasseAcerActiu)
+            AssignarColeccioDeAcerPassiu(FrmMaterials.ClasseAcerPassiu, ClasseAcerPassiu)
+        End If
+
+    End Sub
+
     Private Sub FrmMaterials_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles FrmMaterials.Load
 
         ' The current collections are copied into the dialog before OmplirTotsElsListBox, which
@@ -264,6 +279,18 @@ Public Class FrmTendons
 
         Close()
 
+
+    End Sub
+
+    ''' <summary>
+    ''' Everything is drawn through CreateGraphics, which a repaint erases (on Mono the form comes
+    ''' up blank), so the beam, the points and the tendon are drawn again whenever it repaints.
+    ''' </summary>
+    Private Sub FrmTendons_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+
+        DibuixarTot(Trams)
+        DibuixarTotsElsPunts()
+        DibuixarTraçatDelsTendons()
 
     End Sub
 
@@ -448,7 +475,7 @@ Public Class FrmTendons
         AmpleMaxTrams = LlargATotsElsTrams
         HMaxTrams = HMaxTrams
 
-        XX0 = Size.Width
+        XX0 = FrmPrincipal.Size.Width
         YY0 = Size.Height
 
         XPrimaXX0 = 0.52                    'MARGE Dret
@@ -467,18 +494,19 @@ Public Class FrmTendons
         Y = HMaxTrams      'Alçada màxima dels trams
 
         ' This chain of formulas must match the one in FrmTendons_MouseMove, and the mapping used
-        ' by the drawing routines, or clicks map to the wrong place. For HMaxTrams = 1.0: YY =
-        ' 3.333, XdibuixTram = 3.704, x00 = 9.259, Y00 = 3.704, XPrimaX = -2.778.
+        ' by the drawing routines (DibuixarPunt: the beam length over 0.9 and 0.9, and the width
+        ' of FrmPrincipal), or clicks map to the wrong place. For spans totalling 22: XdibuixTram
+        ' = 24.444, x00 = 27.160, XPrimaX = -2.580.
         YY = Y / YYPrima                      'Alçada bastida per a dibuxar
 
-        XdibuixTram = YY / PuntY                        'Amplada bastida per a dibuixar
+        XdibuixTram = X / PuntY                        'Amplada bastida per a dibuixar
 
-        x00 = XdibuixTram / XXPrima                        'Amplada amb la que es partirà per dimensionar
+        x00 = XdibuixTram / PuntY                        'Amplada amb la que es partirà per dimensionar
 
         Y00 = YY / PuntY                        'Alçada amb la que es partirà per dimensionar
 
 
-        XPrimaX = (-YPrimaYY0 * x00) - (((x00 * PuntY) - XdibuixTram) / 2)
+        XPrimaX = (-YPrimaYY0 * x00) - (((x00 * PuntY) - X) / 2)
 
         YPrimaY = (-XPrimaXX0 * Y00) - (((Y00 * XXPrima) - YY) / 2)
 
@@ -650,7 +678,7 @@ Public Class FrmTendons
         AmpleMaxTrams = LlargATotsElsTrams
         HMaxTrams = HMaxTrams
 
-        XX0 = Size.Width
+        XX0 = FrmPrincipal.Size.Width
         YY0 = Size.Height
 
         XPrimaXX0 = 0.52                    'MARGE Dret
@@ -669,11 +697,11 @@ Public Class FrmTendons
 
 
         YY = Y / YYPrima
-        XdibuixTram = YY / PuntY
-        x00 = XdibuixTram / XXPrima
+        XdibuixTram = X / PuntY
+        x00 = XdibuixTram / PuntY
         Y00 = YY / PuntY
 
-        XPrimaX = (-YPrimaYY0 * x00) - (((x00 * PuntY) - XdibuixTram) / 2)
+        XPrimaX = (-YPrimaYY0 * x00) - (((x00 * PuntY) - X) / 2)
         YPrimaY = (-XPrimaXX0 * Y00) - (((Y00 * XXPrima) - YY) / 2)
         XX00 = XPrimaX + x00
         YY00 = YPrimaY + Y00
