@@ -11,9 +11,11 @@ Public Class FrmEspera
 
         CalcularCoeficientPerduesFregament()
         Me.ProgressBar1.Increment(8)
-        CalcularForcesRemanentsDespresFregament()
-        Me.ProgressBar1.Increment(8)
         CalcularForcesRemanentsDespresFregamentIPenetracio()
+        Me.ProgressBar1.Increment(8)
+        ' After the anchor-slip step, so that the grid holds the joins of the parabolas, where the
+        ' slope peaks (as for the other friction results).
+        CalcularForcesRemanentsDespresFregament()
         Me.ProgressBar1.Increment(8)
         CalcularForcesFinals()
         Me.ProgressBar1.Increment(8)

@@ -1180,57 +1180,58 @@ Public Class MDIParent1
 
 
     ''' <summary>
-    ''' Focusing a child activates it. MdiChildActivate then redraws that child at its current size.
+    ''' Activating a child (Focus does not activate an MDI child on Mono) brings it to the front.
+    ''' MdiChildActivate then redraws that child at its current size.
     ''' </summary>
     Private Sub PèrduesDesprésFregamentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PèrduesDesprésFregamentToolStripMenuItem.Click
-        GraficChild1.Focus()
+        GraficChild1.Activate()
     End Sub
 
     Private Sub PèrduesInstantàniesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PèrduesInstantàniesToolStripMenuItem.Click
-        GraficChild2.Focus()
+        GraficChild2.Activate()
     End Sub
     Private Sub PèrduesDiferidesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PèrduesDiferidesToolStripMenuItem.Click
-        GraficChild3.Focus()
+        GraficChild3.Activate()
     End Sub
     Private Sub PèrduesTotalsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PèrduesTotalsToolStripMenuItem.Click
-        GraficChild4.Focus()
+        GraficChild4.Activate()
     End Sub
     ''' <summary>
     ''' Despite its name, this item opens chart 12, the comparison of instantaneous, deferred and
     ''' total losses.
     ''' </summary>
     Private Sub PèrduesInstantàniesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PèrduesInstantàniesToolStripMenuItem1.Click
-        GraficChild12.Focus()
+        GraficChild12.Activate()
     End Sub
     Private Sub ForcesRemanentsDesprésDelFregamentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForcesRemanentsDesprésDelFregamentToolStripMenuItem.Click
-        GraficChild5.Focus()
+        GraficChild5.Activate()
     End Sub
     Private Sub ForcesRemanentsDesprésFregamentIPenetracióFalquesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForcesRemanentsDesprésFregamentIPenetracióFalquesToolStripMenuItem.Click
-        GraficChild6.Focus()
+        GraficChild6.Activate()
     End Sub
     Private Sub ForcesRemanentsFinalsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForcesRemanentsFinalsToolStripMenuItem.Click
-        GraficChild7.Focus()
+        GraficChild7.Activate()
     End Sub
     Private Sub ForcesEquivalentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForcesEquivalentsToolStripMenuItem.Click
-        GraficChild8.Focus()
+        GraficChild8.Activate()
     End Sub
     Private Sub ForcesRemanentsEnFuncióDelTempsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForcesRemanentsEnFuncióDelTempsToolStripMenuItem.Click
-        GraficChild13.Focus()
+        GraficChild13.Activate()
     End Sub
 
     Private Sub PèrduesTotalsEnFuncióDelTempsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PèrduesTotalsEnFuncióDelTempsToolStripMenuItem.Click
-        GraficChild14.Focus()
+        GraficChild14.Activate()
     End Sub
 
     ''' <summary>
     ''' Opens chart 11, the final tendon stress.
     ''' </summary>
     Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
-        GraficChild11.Focus()
+        GraficChild11.Activate()
     End Sub
 
     Private Sub ForcesEquivalentsEnFuncióDelTempsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ForcesEquivalentsEnFuncióDelTempsToolStripMenuItem.Click
-        GraficChild15.Focus()
+        GraficChild15.Activate()
     End Sub
 
     ''' <summary>

@@ -1217,7 +1217,7 @@ Module MdlPrincipal
         ' Ages at which remaining forces are tabulated, in the same units as m_EdatAEstudiar.
         Tempsfinals(0) = 28
         Tempsfinals(1) = 90
-        Tempsfinals(2) = 356
+        Tempsfinals(2) = 365
         Tempsfinals(3) = 36500
 
 
@@ -1289,7 +1289,7 @@ Module MdlPrincipal
 
         Tempsfinals(0) = 28
         Tempsfinals(1) = 90
-        Tempsfinals(2) = 356
+        Tempsfinals(2) = 365
         Tempsfinals(3) = 36500
 
 
