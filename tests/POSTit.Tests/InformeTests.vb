@@ -34,4 +34,27 @@ Public Class InformeTests
             IO.Directory.Delete(Carpeta, True)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The report of the computed two-span project of CalculTests, written through Word (the stand-in),
+    ''' holds the project's name, its data and the final forces that the module computed.
+    ''' </summary>
+    <Fact>
+    Public Sub LInformeRecullElNomLesDadesIElsResultats()
+        Dim Calcul As New CalculTests
+        Dim Fitxer As String = IO.Path.GetTempFileName()
+        Try
+            m_NomDelProjecteFinal = "Pont de prova"
+            Using Informe As New FrmInformeFinal
+                Informe.GenerarInforme(Fitxer)
+            End Using
+            Dim Text As String = IO.File.ReadAllText(Fitxer)
+            Assert.Contains("Pont de prova", Text)
+            Assert.Contains("HA-30", Text)
+            Assert.Contains("2" & vbTab & "12" & vbTab & "HA-30" & vbTab & "R", Text)
+            Assert.Contains(Format(MatriuDeForcesFinals(5, 0), "0.###") & vbTab & Format(MatriuDeForcesFinals(5, 1) / 1000, "0.##") & vbLf, Text.Replace(vbCr, ""))
+        Finally
+            IO.File.Delete(Fitxer)
+        End Try
+    End Sub
 End Class
