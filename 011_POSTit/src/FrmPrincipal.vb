@@ -934,7 +934,8 @@ Partial Public Class FrmPrincipal
         FrmTendons.Cursor = Cursors.Default
 
         If FrmTendons.m_FrmTendonsObert = False Then
-            FrmTendons.Show()
+            ' Owned by this modal window, so that a window manager keeps it above it.
+            FrmTendons.Show(Me)
             AfegirPuntsInicials()
         Else
             FrmTendons.Select()
