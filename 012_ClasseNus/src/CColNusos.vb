@@ -9,53 +9,27 @@ Public Class CColNusos
     Private m_col As New Collection(Of CNus)
 
 
+    ''' <summary>
+    ''' Every node is stored as AfegirNusAmbPilarInferiorISuperior stores it; the pillar fields a
+    ''' node type does not use stay at Nothing or zero.
+    ''' </summary>
     Public Sub AfegirNusLliure(ByVal Nus As Integer, ByVal Tipus As String)
-        Dim obj As New CNus
-
-        obj.Nus = Nus
-
-        obj.Tipus = Tipus
-
-        m_col.Add(obj)
+        AfegirNusAmbPilarInferiorISuperior(Nus, Tipus, Nothing, Nothing, 0, Nothing, 0)
     End Sub
 
 
     Public Sub AfegirNusArticulat(ByVal Nus As Integer, ByVal Tipus As String)
-        Dim obj As New CNus
-
-        obj.Nus = Nus
-
-        obj.Tipus = Tipus
-
-        m_col.Add(obj)
+        AfegirNusAmbPilarInferiorISuperior(Nus, Tipus, Nothing, Nothing, 0, Nothing, 0)
     End Sub
 
 
     Public Sub AfegirNusEncastat(ByVal Nus As Integer, ByVal Tipus As String)
-        Dim obj As New CNus
-
-        obj.Nus = Nus
-
-        obj.Tipus = Tipus
-
-        m_col.Add(obj)
+        AfegirNusAmbPilarInferiorISuperior(Nus, Tipus, Nothing, Nothing, 0, Nothing, 0)
     End Sub
 
 
     Public Sub AfegirNusAmbPilarInferior(ByVal Nus As Integer, ByVal Tipus As String, ByVal Material As ClasseFormigó.CFormigó, ByVal SeccioPilarInferior As Clase_Seccio.CSeccio, ByVal LongitudPilarInferior As Double)
-        Dim obj As New CNus
-
-        obj.Nus = Nus
-
-        obj.Tipus = Tipus
-
-        obj.Material = Material
-
-        obj.SeccioPilarInferior = SeccioPilarInferior
-
-        obj.LongitudPilarInferior = LongitudPilarInferior
-
-        m_col.Add(obj)
+        AfegirNusAmbPilarInferiorISuperior(Nus, Tipus, Material, SeccioPilarInferior, LongitudPilarInferior, Nothing, 0)
     End Sub
 
 

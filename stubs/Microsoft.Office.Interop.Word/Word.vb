@@ -9,8 +9,6 @@ Public Class Application
     Private m_Documents As New Documents(Me)
     Private m_Selection As New Selection(Me)
 
-    Public Property Visible As Boolean
-
     Public ReadOnly Property Documents As Documents
         Get
             Return m_Documents

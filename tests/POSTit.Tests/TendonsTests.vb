@@ -10,7 +10,6 @@ Imports POSTit
 Public Class TendonsTests
     Implements IDisposable
 
-    Private ReadOnly Vistos As New List(Of String)
     Private ReadOnly Errors As New List(Of Exception)
     Private Frm As FrmPrincipal
     Private Tendons As FrmTendons
@@ -35,27 +34,7 @@ Public Class TendonsTests
     ''' the two spans and presses "Següent-->".
     ''' </summary>
     Private Sub ObrirTendons()
-        AppDomain.CurrentDomain.SetData("DataDirectory", IO.Path.GetDirectoryName(GetType(TendonsTests).Assembly.Location))
-        ClasseSeccions = New Clase_Seccio.CColSeccio
-        ClasseFormigo = New ClasseFormigó.CColFormigó
-        ClasseAcerActiu = New ClasseAcer.CColAcer
-        PuntDinsTram = New ClassePuntDinsTram.CColPuntDinsTram
-        Trams = Nothing
-        Global.POSTit.My.MyProject.Forms.FrmPrincipal = Nothing
-        Global.POSTit.My.MyProject.Forms.FrmTendons = Nothing
-        Frm = Global.POSTit.My.MyProject.Forms.FrmPrincipal
-
-        Dim Rellotge As New Timer With {.Interval = 50}
-        AddHandler Rellotge.Tick, AddressOf ContestarArrencada
-        Rellotge.Start()
-        Frm.Show()
-        Dim Limit As Date = Now.AddSeconds(10)
-        Do While Vistos.Count < 3 AndAlso Now < Limit
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Rellotge.Stop()
-
+        Frm = New TramsTests().Arrencar()
         Frm.Button3_Click(Nothing, EventArgs.Empty)
         Frm.Button3_Click(Nothing, EventArgs.Empty)
         Frm.DataSet11.Trams(0).Longitud = 10
@@ -64,32 +43,6 @@ Public Class TendonsTests
         Frm.Button1_Click(Nothing, EventArgs.Empty)
         Tendons = Global.POSTit.My.MyProject.Forms.FrmTendons
         Application.DoEvents()
-    End Sub
-
-    Private Sub ContestarArrencada(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            Dim Nom As String = f.GetType().Name
-            If Vistos.Contains(Nom) OrElse Not f.Visible Then Continue For
-            If TypeOf f Is FrmInici Then
-                Vistos.Add(Nom)
-                f.BeginInvoke(New MethodInvoker(AddressOf CType(f, FrmInici).Button1.PerformClick))
-            ElseIf TypeOf f Is FrmMaterials.FrmMaterial Then
-                Vistos.Add(Nom)
-                With CType(f, FrmMaterials.FrmMaterial)
-                    .ClasseFormigo.DefinirMaterial("HA-25", 27264000000.0, 0.2, 11360000000.0, 0.00001, 2500, 25000, 25000000, 33000000, 16666666.7, 1.5, 1)
-                    .ClasseAcerActiu.DefinirMaterial("Y 1860 S7", 190000000000.0, 0.3, 73000000000.0, 0.000012, 7850, 77000, 1860000000, 0.035, 2.5)
-                    .m_TotEstaAcceptat = True
-                End With
-                f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
-            ElseIf TypeOf f Is ClasseFrmSeccions.FrmSeccions Then
-                Vistos.Add(Nom)
-                With CType(f, ClasseFrmSeccions.FrmSeccions)
-                    .Seccio.AfegirSeccioQuadrada("R30x60", 30, 60)
-                    .m_TotAcceptat = True
-                End With
-                f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
-            End If
-        Next
     End Sub
 
     ''' <summary>

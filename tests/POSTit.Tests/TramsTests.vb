@@ -16,15 +16,18 @@ Public Class TramsTests
     ''' <summary>
     ''' Shows FrmPrincipal as SplashScreen1 does and answers each dialog of the start as a user
     ''' would: continue (or leave), accept a concrete and an active steel, accept a 30 x 60 section.
+    ''' TendonsTests starts the same way.
     ''' </summary>
-    Private Sub Arrencar(Optional ByVal Sortir As Boolean = False)
+    Friend Function Arrencar(Optional ByVal Sortir As Boolean = False) As FrmPrincipal
         SortirAlInici = Sortir
         AppDomain.CurrentDomain.SetData("DataDirectory", IO.Path.GetDirectoryName(GetType(TramsTests).Assembly.Location))
         ClasseSeccions = New Clase_Seccio.CColSeccio
         ClasseFormigo = New ClasseFormigó.CColFormigó
         ClasseAcerActiu = New ClasseAcer.CColAcer
+        PuntDinsTram = New ClassePuntDinsTram.CColPuntDinsTram
         Trams = Nothing
         Global.POSTit.My.MyProject.Forms.FrmPrincipal = Nothing
+        Global.POSTit.My.MyProject.Forms.FrmTendons = Nothing
         Frm = Global.POSTit.My.MyProject.Forms.FrmPrincipal
 
         Dim Rellotge As New Timer With {.Interval = 50}
@@ -38,7 +41,8 @@ Public Class TramsTests
             Threading.Thread.Sleep(10)
         Loop
         Rellotge.Stop()
-    End Sub
+        Return Frm
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         AppDomain.CurrentDomain.SetData("DataDirectory", Nothing)
