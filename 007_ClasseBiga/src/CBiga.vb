@@ -339,52 +339,43 @@ Public Class CBiga
             End If
             'ara per la resta d'elements
             If indexTram > 1 And indexTram < NombreTrams - 2 Then
-                'buscarem sempre les columnes
-                'que siguin nombres parells, representaràn allò vermell(el nus)
-                Dim color As Double
-                ' Only even indexTram fills rows here, and it fills two rows at a time, indexTram
-                ' and indexTram+1. Odd values would overwrite rows that already hold a span's
-                ' ends.
-                color = indexTram Mod 2
-                If color = 0 Then
-                    'tenim un nus
-                    'hem de buscar les files per veure quina se'ns queda inscrita
-                    Dim multipquestededesalt As Integer
-                    multipquestededesalt = indexTram - 1
-                    For indexcolumnes = 0 To NombreTrams - 2
-                        If indexcolumnes = (0 + multipquestededesalt) Then
-                            m_MatriuDeRigidesaGeneral(indexTram, indexcolumnes) = 4 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
-                            m_MatriuDeRigidesaGeneral(indexTram + 1, indexcolumnes) = 2 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
-                        ElseIf indexcolumnes = (1 + multipquestededesalt) Then
-                            m_MatriuDeRigidesaGeneral(indexTram, indexcolumnes) = 2 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
-                            m_MatriuDeRigidesaGeneral(indexTram + 1, indexcolumnes) = 4 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
-                        Else
-                            m_MatriuDeRigidesaGeneral(indexTram, indexcolumnes) = 0
-                            m_MatriuDeRigidesaGeneral(indexTram + 1, indexcolumnes) = 0
-                        End If
-                    Next
-                End If
+                'tenim un nus
+                'hem de buscar les files per veure quina se'ns queda inscrita
+                Dim multipquestededesalt As Integer
+                multipquestededesalt = indexTram - 1
+                For indexcolumnes = 0 To NombreTrams - 2
+                    If indexcolumnes = (0 + multipquestededesalt) Then
+                        m_MatriuDeRigidesaGeneral(2 * indexTram - 2, indexcolumnes) = 4 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
+                        m_MatriuDeRigidesaGeneral(2 * indexTram - 1, indexcolumnes) = 2 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
+                    ElseIf indexcolumnes = (1 + multipquestededesalt) Then
+                        m_MatriuDeRigidesaGeneral(2 * indexTram - 2, indexcolumnes) = 2 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
+                        m_MatriuDeRigidesaGeneral(2 * indexTram - 1, indexcolumnes) = 4 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
+                    Else
+                        m_MatriuDeRigidesaGeneral(2 * indexTram - 2, indexcolumnes) = 0
+                        m_MatriuDeRigidesaGeneral(2 * indexTram - 1, indexcolumnes) = 0
+                    End If
+                Next
             End If
             'ara per als dos últims
             If indexTram >= NombreTrams - 2 Then
                 ' With three spans or fewer the only interior span is span 1, and the indexTram =
                 ' 0 block has already filled both of its rows and both node columns. Jumping
-                ' straight to the product keeps the last-spans block from writing rows 2 and 3,
-                ' which a 2-row matrix does not have.
+                ' straight to the product keeps the last-spans block from writing the same span
+                ' again.
                 If (NombreTrams - 1) <= 2 Then
                     GoTo omitircalcul
                 End If
                 If indexTram = NombreTrams - 2 Then
                     For indexcolumnes = 0 To NombreTrams - 2
                         If indexcolumnes = NombreTrams - 2 Then
-                            m_MatriuDeRigidesaGeneral(indexTram + 1, indexcolumnes) = 2 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
-                            m_MatriuDeRigidesaGeneral(indexTram + 2, indexcolumnes) = 4 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
+                            m_MatriuDeRigidesaGeneral(2 * indexTram - 2, indexcolumnes) = 2 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
+                            m_MatriuDeRigidesaGeneral(2 * indexTram - 1, indexcolumnes) = 4 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
                         ElseIf indexcolumnes = NombreTrams - 3 Then
-                            m_MatriuDeRigidesaGeneral(indexTram + 1, indexcolumnes) = 4 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
-                            m_MatriuDeRigidesaGeneral(indexTram + 2, indexcolumnes) = 2 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
+                            m_MatriuDeRigidesaGeneral(2 * indexTram - 2, indexcolumnes) = 4 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
+                            m_MatriuDeRigidesaGeneral(2 * indexTram - 1, indexcolumnes) = 2 * EntrarDinsDeLaColeccioDeTrams(indexTram).Formigo.ModulDeformacioLongitudinalFormigoA28Dies * EntrarDinsDeLaColeccioDeTrams(indexTram).Seccio.InerciaY() / (m_MatriuLongitudCadaTram(indexTram, 1))
                         Else
-                            m_MatriuDeRigidesaGeneral(indexTram + 1, indexcolumnes) = 0
-                            m_MatriuDeRigidesaGeneral(indexTram + 2, indexcolumnes) = 0
+                            m_MatriuDeRigidesaGeneral(2 * indexTram - 2, indexcolumnes) = 0
+                            m_MatriuDeRigidesaGeneral(2 * indexTram - 1, indexcolumnes) = 0
                         End If
                     Next
                 End If

@@ -39,4 +39,25 @@ Public Class BigaTests
         End With
         Assert.Equal(MomentEsperat, Biga.CalcularMomentEnQualsevolPuntDeLaBiga(X), 0.000000001)
     End Sub
+
+    ' Overhang 1, spans 6, 5, 6, 6, overhang 1 (joints 0 1 7 12 18 24 25): the three-moment equation
+    ' with M = -w/2 = -2.25 at joints 1 and 24 gives the interior support moments below. This beam
+    ' passes through every block that fills the end-moment rows of the interior spans.
+    <Theory>
+    <InlineData(7.0, -14.694982394366196)>
+    <InlineData(12.0, -9.367077464788732)>
+    <InlineData(18.0, -17.34573063380282)>
+    <InlineData(24.0, -2.25)>
+    Public Sub MomentsDeQuatreTramsEntreVoladissos(ByVal X As Double, ByVal MomentEsperat As Double)
+        Dim ColFormigo As New ClasseFormigó.CColFormigó
+        Dim ColSeccio As New Clase_Seccio.CColSeccio
+        ColFormigo.DefinirMaterial("HA-25", 27000000.0, 0.2, 0, 0, 25, 25, 25000000.0, 33000000.0, 16670000.0, 0.25, 1.5)
+        ColSeccio.AfegirSeccioQuadrada("R", 0.3, 0.6)
+        Dim Nusos() As Double = {0, 1, 7, 12, 18, 24, 25}
+        Dim Biga As New CBiga
+        For i As Integer = 0 To Nusos.Length - 2
+            Biga.EntrarDinsDeLaColeccioDeTrams.AfegirTram(Nusos(i), Nusos(i + 1), False, i > 0, i = 0, False, i < Nusos.Length - 2, i = Nusos.Length - 2, ColSeccio(0), ColFormigo(0))
+        Next
+        Assert.Equal(MomentEsperat, Biga.CalcularMomentEnQualsevolPuntDeLaBiga(X), 0.000001)
+    End Sub
 End Class
