@@ -584,6 +584,15 @@ public class FrmMaterial : System.Windows.Forms.Form
         if (!FrmAcerPassiu.m_FrmAcerPassiuAcceptat)
             return;
         object[] D = { FrmAcerPassiu.TextBox40.Text, FrmAcerPassiu.TextBox39.Text, FrmAcerPassiu.TextBox38.Text, FrmAcerPassiu.TextBox37.Text, FrmAcerPassiu.TextBox36.Text, FrmAcerPassiu.TextBox35.Text, FrmAcerPassiu.TextBox34.Text, FrmAcerPassiu.TextBox33.Text, FrmAcerPassiu.TextBox32.Text, FrmAcerPassiu.TextBox31.Text, FrmAcerPassiu.TextBox19.Text, FrmAcerPassiu.TextBox41.Text };
+        // A name already in Usuari is refused, as FrmSeccions refuses a repeated section name.
+        foreach (DataRow Fila in m_DadesAcerPassiu.Tables[m_NomTaulaUsuari].Rows)
+        {
+            if (Equals(Fila[0], D[0]))
+            {
+                MessageBox.Show("Ja existeix un acer passiu d'usuari amb el nom " + D[0] + ".", "Avís", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+                return;
+            }
+        }
         ExecutarSql(m_ConnexioAcerPassiu, "INSERT INTO `Usuari` VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", D);
         m_DadesAcerPassiu.Tables[m_NomTaulaUsuari].Rows.Add(D);
         OmplirTreeView(TreeView3, m_DadesAcerPassiu);

@@ -85,6 +85,8 @@ Partial Public Class FrmPrincipal
         End With
 
         With FrmTendons.DataSet31
+            ' Filled here too: the tendon window fills it only when it loads.
+            FrmTendons.OleDbDataAdapter1.Fill(FrmTendons.DataSet31)
             Dim dl As DataTable = New DataTable
             dl = .Punts
             Dim dr As DataRowCollection = dl.Rows
@@ -499,6 +501,9 @@ Partial Public Class FrmPrincipal
         Dim NumeroDeSeccions1 As Integer
         Dim NumeroDeSeccions2 As Integer
 
+        ' A combo cell still in edit would be synchronised with the lists while they are rebuilt.
+        DataGridView3.EndEdit()
+        DataGridView4.EndEdit()
         NumeroDeSeccions = ClasseSeccions.ComptarNumeroDeSeccions()
         NumeroDeSeccions1 = ClasseSeccions.ComptarNumeroDeSeccions()
 
@@ -587,6 +592,9 @@ Partial Public Class FrmPrincipal
         Dim NumeroDeMaterials1 As Integer
         Dim NumeroDeMaterials2 As Integer
 
+        ' A combo cell still in edit would be synchronised with the lists while they are rebuilt.
+        DataGridView3.EndEdit()
+        DataGridView4.EndEdit()
         NumeroDeMaterials = ClasseFormigo.ComptarNumeroDeMaterials()
         NumeroDeMaterials1 = ClasseFormigo.ComptarNumeroDeMaterials()
 

@@ -31,13 +31,13 @@ namespace Materials.Tests
             afegir.PerformClick();
         }
 
-        // Drives the next modal dialog of type T once it is up.
-        static void QuanSObri<T>(Action<T> accio) where T : Form
+        // Drives the next modal dialog of type T (titled titol, if given) once it is up.
+        static void QuanSObri<T>(Action<T> accio, string titol = null) where T : Form
         {
             var rellotge = new Timer { Interval = 50 };
             rellotge.Tick += (s, e) =>
             {
-                var d = Application.OpenForms.OfType<T>().FirstOrDefault(x => x.Visible);
+                var d = Application.OpenForms.OfType<T>().FirstOrDefault(x => x.Visible && (titol == null || x.Text == titol));
                 if (d == null) return;
                 rellotge.Stop();
                 accio(d);
@@ -50,7 +50,7 @@ namespace Materials.Tests
             using (var c = new SqliteConnection("Data Source=" + Path.Combine(carpeta, "BaseDadesAcerPassiu.mdb")))
             {
                 c.Open();
-                return Convert.ToString(new SqliteCommand("SELECT `" + columna + "` FROM `Usuari`", c).ExecuteScalar());
+                return Convert.ToString(new SqliteCommand("SELECT " + columna + " FROM `Usuari`", c).ExecuteScalar());
             }
         }
 
@@ -111,6 +111,20 @@ namespace Materials.Tests
                 Assert.Equal("B 600 U", (string)f.ListBox3.Items[0]);
                 Assert.Equal(6e8, f.ClasseAcerPassiu[0].fyk);
                 Assert.Equal("6E+08", Usuari(copia, "TensioCaracterística"));
+
+                // The same name again is refused with a message: one row, the lists as they were.
+                bool avisat = false;
+                QuanSObri<FrmAcerPassiu>(d =>
+                {
+                    d.TextBox40.Text = "B 600 U";
+                    QuanSObri<Form>(m => { avisat = true; m.Close(); }, "Avís");
+                    d.Button2.PerformClick();
+                });
+                f.Button10.PerformClick();
+                Assert.True(avisat);
+                Assert.Equal("1", Usuari(copia, "COUNT(*)"));
+                Assert.Equal(new object[] { "B 600 U" }, f.ListBox3.Items.Cast<object>());
+                Assert.Equal(1, f.ClasseAcerPassiu.ComptarNumeroDeMaterials());
 
                 QuanSObri<FrmEditarAcerPassiu>(d =>
                 {

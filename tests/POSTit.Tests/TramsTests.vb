@@ -193,6 +193,49 @@ Public Class TramsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Points left in Punts by a session that was killed are emptied when the program is left from
+    ''' the start dialog, before the tendon window has ever been opened.
+    ''' </summary>
+    <Fact>
+    Public Sub SortirBuidaElsPuntsQueHanQuedatSenseObrirElsTendons()
+        AppDomain.CurrentDomain.SetData("DataDirectory", IO.Path.GetDirectoryName(GetType(TramsTests).Assembly.Location))
+        Dim Punts As New DataSet3
+        Punts.Punts.AddPuntsRow(1, 1, 0, 0.3, 0, 0, 0, 0)
+        Punts.Punts.AddPuntsRow(2, 1, 5, 0.55, 50, 5, 0, 0)
+        Dim Adaptador As Mono.Data.Sqlite.SqliteDataAdapter = New FrmTendons().OleDbDataAdapter1
+        Adaptador.Update(Punts)
+        Arrencar(Sortir:=True)
+        Punts.Clear()
+        Adaptador.Fill(Punts)
+        Assert.Equal(0, Punts.Punts.Count)
+    End Sub
+
+    ''' <summary>
+    ''' A span's Material combo still in edit when the materials dialog closes: its lists are
+    ''' rebuilt with the edit ended, and the program goes on.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaCombaEnEdicioNoTombaElTancamentDeMaterials()
+        Arrencar()
+        Try
+            AfegirDosTrams()
+            Frm.DataGridView3.CurrentCell = Frm.DataGridView3(Frm.MaterialDataGridViewComboBoxColumn.Index, 0)
+            Frm.DataGridView3.BeginEdit(True)
+            Assert.True(Frm.DataGridView3.IsCurrentCellInEditMode)
+            Vistos.Remove("FrmMaterial")
+            Dim Rellotge As New Timer With {.Interval = 50}
+            AddHandler Rellotge.Tick, AddressOf ContestarDialegs
+            Rellotge.Start()
+            Frm.DefinirMaterialsToolStripMenuItem.PerformClick()
+            Rellotge.Stop()
+            Assert.False(Frm.DataGridView3.IsCurrentCellInEditMode)
+            Assert.Equal("HA-25", Frm.DataSet11.Trams(0).Material)
+        Finally
+            Frm.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LesOpcionsDeProgramaMantenenIgualsLesDuesDivisions()
         Dim Opcions As New FrmDadesPrograma
