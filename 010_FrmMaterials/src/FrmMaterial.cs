@@ -584,19 +584,26 @@ public class FrmMaterial : System.Windows.Forms.Form
         if (!FrmAcerPassiu.m_FrmAcerPassiuAcceptat)
             return;
         object[] D = { FrmAcerPassiu.TextBox40.Text, FrmAcerPassiu.TextBox39.Text, FrmAcerPassiu.TextBox38.Text, FrmAcerPassiu.TextBox37.Text, FrmAcerPassiu.TextBox36.Text, FrmAcerPassiu.TextBox35.Text, FrmAcerPassiu.TextBox34.Text, FrmAcerPassiu.TextBox33.Text, FrmAcerPassiu.TextBox32.Text, FrmAcerPassiu.TextBox31.Text, FrmAcerPassiu.TextBox19.Text, FrmAcerPassiu.TextBox41.Text };
-        // A name already in Usuari is refused, as FrmSeccions refuses a repeated section name.
-        foreach (DataRow Fila in m_DadesAcerPassiu.Tables[m_NomTaulaUsuari].Rows)
-        {
-            if (Equals(Fila[0], D[0]))
-            {
-                MessageBox.Show("Ja existeix un acer passiu d'usuari amb el nom " + D[0] + ".", "Avís", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
-                return;
-            }
-        }
+        if (NomAcerPassiuRepetit(D[0], null))
+            return;
         ExecutarSql(m_ConnexioAcerPassiu, "INSERT INTO `Usuari` VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", D);
         m_DadesAcerPassiu.Tables[m_NomTaulaUsuari].Rows.Add(D);
         OmplirTreeView(TreeView3, m_DadesAcerPassiu);
         AfegirAcerPassiu(D);
+    }
+
+    // A name that another row of Usuari holds is refused, as FrmSeccions refuses a repeated section name.
+    private bool NomAcerPassiuRepetit(object Nom, DataRow FilaPropia)
+    {
+        foreach (DataRow Fila in m_DadesAcerPassiu.Tables[m_NomTaulaUsuari].Rows)
+        {
+            if (Fila != FilaPropia && Equals(Fila[0], Nom))
+            {
+                MessageBox.Show("Ja existeix un acer passiu d'usuari amb el nom " + Nom + ".", "Avís", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+                return true;
+            }
+        }
+        return false;
     }
 
     // Editar: the user active steels of the catalogue, changed in FrmEditarAcerActiu.
@@ -643,6 +650,8 @@ public class FrmMaterial : System.Windows.Forms.Form
             return;
         DataRow Fila = Taula.Rows[FrmEditarAcerPassiu.m_FilaDeAcerPassiuQuePertany];
         object[] D = { FrmEditarAcerPassiu.TextBox40.Text, FrmEditarAcerPassiu.TextBox39.Text, FrmEditarAcerPassiu.TextBox38.Text, FrmEditarAcerPassiu.TextBox37.Text, FrmEditarAcerPassiu.TextBox36.Text, FrmEditarAcerPassiu.TextBox35.Text, FrmEditarAcerPassiu.TextBox34.Text, FrmEditarAcerPassiu.TextBox33.Text, FrmEditarAcerPassiu.TextBox32.Text, FrmEditarAcerPassiu.TextBox31.Text, FrmEditarAcerPassiu.TextBox19.Text, FrmEditarAcerPassiu.TextBox41.Text, Fila[0] };
+        if (NomAcerPassiuRepetit(D[0], Fila))
+            return;
         ExecutarSql(m_ConnexioAcerPassiu, "UPDATE `Usuari` SET `TipusAcerPassiu` = ?, `MòdulElasticitat` = ?, `CoeficientPoisson` = ?, `MòdulTorció` = ?, `CoeficientTèrmic` = ?, `Densitat` = ?, `PesEspecific` = ?, `TensioCaracterística` = ?, `TensioCàlcul` = ?, `TensioTensat` = ?, `DeformacióCaracterística` = ?, `CoeficientSeguretat` = ? WHERE `TipusAcerPassiu` = ?", D);
         for (int I = 0; I < ClasseAcerPassiu.ComptarNumeroDeMaterials(); I++)
             if (ClasseAcerPassiu[I].NomAcerPassiu == Conversions.ToString(D[12]))

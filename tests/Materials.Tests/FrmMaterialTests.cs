@@ -133,6 +133,28 @@ namespace Materials.Tests
                     d.Button2.PerformClick();
                 });
                 f.Button11.PerformClick();
+
+                // Renaming another user steel to that name is refused too: both rows and the list stay.
+                QuanSObri<FrmAcerPassiu>(d =>
+                {
+                    d.TextBox40.Text = "B 700 U";
+                    d.TextBox33.Text = "7E+08";
+                    d.Button2.PerformClick();
+                });
+                f.Button10.PerformClick();
+                avisat = false;
+                QuanSObri<FrmEditarAcerPassiu>(d =>
+                {
+                    d.TreeView2.SelectedNode = d.TreeView2.Nodes[0].Nodes[1];
+                    d.TextBox40.Text = "B 600 U";
+                    QuanSObri<Form>(m => { avisat = true; m.Close(); }, "Avís");
+                    d.Button2.PerformClick();
+                });
+                f.Button11.PerformClick();
+                Assert.True(avisat);
+                Assert.Equal("B 600 U,B 700 U", Usuari(copia, "group_concat(TipusAcerPassiu)"));
+                Assert.Equal("6.5E+08,7E+08", Usuari(copia, "group_concat(TensioCaracterística)"));
+                Assert.Equal(new object[] { "B 600 U", "B 700 U" }, f.ListBox3.Items.Cast<object>());
                 f.Close();
 
                 Assert.Equal("6.5E+08", Usuari(copia, "TensioCaracterística"));
