@@ -282,8 +282,8 @@ Public Class CFormigó
         u = Perimetre
         S = CoeficientS
 
-        ' Strength is taken at the studied age t, not at loading age t0.
-        fck = CalcularResistenciaCaracteristica(fck28, t, S) / 1000000
+        ' Strength is taken at 28 days, not at the studied age t or loading age t0.
+        fck = fck28 / 1000000
 
         ' If Ac and u are in m² and m, this gives the notional size in mm. For a 0.3 x 0.5
         ' section, 2 * 0.15 / 1.6 = 0.1875 m, which is 187.5 mm. A zero perimeter gives Infinity.
@@ -332,7 +332,7 @@ Public Class CFormigó
         S = CoeficientS
 
 
-        fck = CalcularResistenciaCaracteristica(fck28, t, S) / 1000000
+        fck = fck28 / 1000000
 
         E = (2 * Ac / u) * 1000
 
@@ -373,7 +373,7 @@ Public Class CFormigó
         u = Perimetre
         S = CoeficientS
 
-        fck = CalcularResistenciaCaracteristica(fck28, t, S) / 1000000
+        fck = fck28 / 1000000
 
         E = (2 * Ac / u) * 1000
 

@@ -29,24 +29,23 @@ Public Class FormigoTests
     End Sub
 
     ' Section 0.30 × 0.50 m: Ac = 0.15 m², u = 1.6 m, e = 2·Ac/u = 187.5 mm. RH = 70 %, loaded at
-    ' t0 = 7, studied at t = 10000 days. The class takes the strength at the studied age t (its own
-    ' comment says so): fck(10000) = 38·e^(0.25·(1 - √0.0028)) - 8 = 40.1517 MPa.
-    ' Creep (EHE 39.8): φHR = 1 + (100 - 70)/(9.9·e^(1/3)) = 1.529443; β(fcm) = 16.8/√48.1517 = 2.421047;
+    ' t0 = 7, studied at t = 10000 days. Both formulas take the 28-day strength, fck = 30 MPa.
+    ' Creep (EHE 39.8): φHR = 1 + (100 - 70)/(9.9·e^(1/3)) = 1.529443; β(fcm) = 16.8/√38 = 2.725320;
     ' β(t0) = 1/(0.1 + 7^0.2) = 0.634609; βH = 1.5·187.5·(1 + 0.84^18) + 250 = 543.443;
-    ' βc = (9993/(543.443 + 9993))^0.3 = 0.984239; φ = 2.312828.
+    ' βc = (9993/(543.443 + 9993))^0.3 = 0.984239; φ = 2.603500.
     <Fact>
     Public Sub CoeficientDeFluencia()
         Dim F As CFormigó = Formigo()
-        Assert.Equal(2.312827970454478, F.CalcularCoeficientFluencia(F.fckA28Dies, 70, 0.15, 1.6, 7, 10000, F.CoeficientS), 0.000000001)
+        Assert.Equal(2.603499826896253, F.CalcularCoeficientFluencia(F.fckA28Dies, 70, 0.15, 1.6, 7, 10000, F.CoeficientS), 0.000000001)
     End Sub
 
-    ' Shrinkage (EHE 39.7) from t0 = 7 to t = 10000, same section and RH: εs = (570 - 5·40.1517)·1e-6
-    ' = 369.241e-6; βs = √(9993/(0.035·187.5² + 9993)) = 0.943592.
-    ' In air βHR = -1.55·(1 - 0.7³) = -1.01835: ε = -354.807e-6. Submerged βHR = 0.25: ε = 87.103e-6.
+    ' Shrinkage (EHE 39.7) from t0 = 7 to t = 10000, same section and RH: εs = (570 - 5·30)·1e-6
+    ' = 420e-6; βs = √(9993/(0.035·187.5² + 9993)) = 0.943592.
+    ' In air βHR = -1.55·(1 - 0.7³) = -1.01835: ε = -403.581e-6. Submerged βHR = 0.25: ε = 99.077e-6.
     <Fact>
     Public Sub DeformacioDeRetraccio()
         Dim F As CFormigó = Formigo()
-        Assert.Equal(-0.0003548066046537191, F.CalcularCoeficientRetraccioEstructuresAlAire(F.fckA28Dies, 70, 0.15, 1.6, 7, 10000, F.CoeficientS), 0.000000000001)
-        Assert.Equal(0.00008710330550736955, F.CalcularCoeficientRetraccioEstructuresSubmergides(F.fckA28Dies, 70, 0.15, 1.6, 7, 10000, F.CoeficientS), 0.000000000001)
+        Assert.Equal(-0.0004035810361439677, F.CalcularCoeficientRetraccioEstructuresAlAire(F.fckA28Dies, 70, 0.15, 1.6, 7, 10000, F.CoeficientS), 0.000000000001)
+        Assert.Equal(0.00009907719255265076, F.CalcularCoeficientRetraccioEstructuresSubmergides(F.fckA28Dies, 70, 0.15, 1.6, 7, 10000, F.CoeficientS), 0.000000000001)
     End Sub
 End Class

@@ -127,12 +127,12 @@ Public Class TendoTests
 
     ' Hand check at x = 5 (e = 0.55 - 0.30 = 0.25 m; A = 0.18 m², I = 0.3·0.6³/12 = 0.0054 m⁴,
     ' u = 1.8 m), t0 = 28, t = 36500 days, HR 80 %, s = 0.25, 011's defaults σc = 0.15·fck and χ = 1.
-    ' EHE by hand: fck(t) = 38·e^(0.25·(1 - √(28/t))) - 8 = 40.456 MPa, e = 2A/u = 200 mm,
-    ' φ = βH·β(fcm)·β(t0)·βc = 1.3454·2.4134·0.48846·0.99436 = 1.5771,
-    ' εcs = -1.55·(1 - 0.8³)·(570 - 5·40.456)e-6·√(36472/(0.035·200² + 36472)) = -2.7295e-4,
+    ' EHE by hand, with the 28-day fck = 30 MPa: e = 2A/u = 200 mm,
+    ' φ = βH·β(fcm)·β(t0)·βc = 1.3454·2.7253·0.48845·0.99436 = 1.7809,
+    ' εcs = -1.55·(1 - 0.8³)·(570 - 5·30)e-6·√(36472/(0.035·200² + 36472)) = -3.1176e-4,
     ' Ec(t) = 3e10·e^(0.125·(1 - √(28/t))) = 3.3877e10, n = 5.7561.
     ' ΔP = -(n·φ·σc + Ep·|εcs| + 0.8·0.03·P/Ap)·Ap / (1 + n·Ap/A·(1 + A·e²/I)·(1 + φ))
-    '    = about -113.85 MPa · 0.001 / 1.2541 ≈ -90.8 kN at P ≈ 824 kN.
+    '    = about -126.70 MPa · 0.001 / 1.2742 ≈ -99.4 kN at P ≈ 824 kN.
     <Fact>
     Public Sub ForcesFinalsAmbPerduesDiferides()
         Dim Trams As New ClasseTram.CColTram
@@ -152,8 +152,8 @@ Public Class TendoTests
         Dim Fila5 As Integer = Fila(Finals, 5)
         Dim P As Double = Penetracio(Fila5, 1)
         Dim n As Double = Ep / 33877000000.0
-        Dim Phi As Double = 1.5771
-        Dim Numerador As Double = n * Phi * 0.15 * 30000000.0 + Ep * 0.00027295 + 0.8 * 0.03 * P / Ap
+        Dim Phi As Double = 1.7809
+        Dim Numerador As Double = n * Phi * 0.15 * 30000000.0 + Ep * 0.00031176 + 0.8 * 0.03 * P / Ap
         Dim Denominador As Double = 1 + n * Ap / 0.18 * (1 + 0.18 * 0.25 ^ 2 / 0.0054) * (1 + Phi)
         Assert.Equal(-Numerador * Ap / Denominador, Finals(Fila5, 1) - P, 90.0)
     End Sub
