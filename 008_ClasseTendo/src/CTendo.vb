@@ -1100,6 +1100,7 @@ Public Class CTendo
             Loop
 
             AntitransformadaXinicialNegativa(m_ColPunts, Diferencia)
+            XFinalIntegral = XFinalIntegral - Diferencia
             CalcularVectorX()
 
             If m_NombreDePuntsEnQueEsDiscretitzaElTendo < 1 Then
@@ -1966,6 +1967,8 @@ Public Class CTendo
             ' distance from its left end.
             m_MatriuDeMomentsACausaDelPesPropi(Idx, 1) = Biga.CalcularMomentEnQualsevolPuntDeLaBiga(m_MatriuDeMomentsACausaDelPosttensat(Idx, 0) + Diferencia)
         Next
+
+        AntitransformadaXinicialNegativa(m_ColPunts, Diferencia)
 
         MatriuDeMomentsACausaDelPesPropi = m_MatriuDeMomentsACausaDelPesPropi
     End Sub

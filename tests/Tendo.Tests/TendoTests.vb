@@ -19,7 +19,7 @@ Public Class TendoTests
     Private Const Ep As Double = 195000000000.0
     Private Const Ap As Double = 0.001
 
-    Private Shared Function Tendo(ByVal Trams As ClasseTram.CColTram) As CTendo
+    Private Shared Function Tendo(ByVal Trams As ClasseTram.CColTram, Optional ByVal Desplaçament As Double = 0) As CTendo
         Dim Formigons As New ClasseFormigó.CColFormigó
         Formigons.DefinirMaterial("HA-30", 30000000000.0, 0.2, 0, 0.00001, 2500, 25000, 30000000.0, 38000000.0, 20000000.0, 0.25, 1.5)
         Dim Seccions As New Clase_Seccio.CColSeccio
@@ -42,7 +42,7 @@ Public Class TendoTests
         For i As Integer = 0 To CInt(Punts.ComptarNumeroDePunts) - 1
             ' Beam X = lengths of the spans before the point's span (Denominacio is one-based)
             ' plus its X in the span, as OmplirDataGridView2 fills column 5.
-            Dim X As Double = Punts(i).CoordenadaX
+            Dim X As Double = Punts(i).CoordenadaX + Desplaçament
             For m As Integer = 0 To Punts(i).Tram.Denominacio - 2
                 X = X + Trams(m).Longitud
             Next
@@ -123,6 +123,21 @@ Public Class TendoTests
             Area = Area + Pas * (T.InterpolacioDeLesForcesRemanents(k * Pas) + T.InterpolacioDeLesForcesRemanents((k + 1) * Pas)) / 2 - Pas * Pxf
         Next
         Assert.Equal(0.006 * Ap * Ep, 2 * Area, 0.006 * Ap * Ep * 0.01)
+    End Sub
+
+    ' The same tendon laid out from X = -3 keeps the slip length and forces of the one from X = 0,
+    ' each row 3 m further left.
+    <Fact>
+    Public Sub PenetracioDeCunyaAmbXInicialNegativa()
+        Dim Penetracio(,) As Double = Nothing, PenetracioDesplaçada(,) As Double = Nothing
+        Tendo(New ClasseTram.CColTram).CalcularForcesRemanentsTotalsDespresDelFregament(0.001, 20, Penetracio)
+        Tendo(New ClasseTram.CColTram, -3).CalcularForcesRemanentsTotalsDespresDelFregament(0.001, 20, PenetracioDesplaçada)
+
+        Assert.Equal(UBound(Penetracio), UBound(PenetracioDesplaçada))
+        For i As Integer = 0 To UBound(Penetracio)
+            Assert.Equal(Penetracio(i, 0) - 3, PenetracioDesplaçada(i, 0), 0.000001)
+            Assert.Equal(Penetracio(i, 1), PenetracioDesplaçada(i, 1), 0.01)
+        Next
     End Sub
 
     ' Hand check at x = 5 (e = 0.55 - 0.30 = 0.25 m; A = 0.18 m², I = 0.3·0.6³/12 = 0.0054 m⁴,
