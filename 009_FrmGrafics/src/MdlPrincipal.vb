@@ -98,6 +98,7 @@ Module MdlPrincipal
         DesAboltY = 28
         InicialCilindreY2 = 28
         Angle = 90
+        System.Windows.Forms.Application.Run(ClasseGrafics)
 
 
     End Sub
