@@ -16,6 +16,12 @@ Public Class FrmTendons
     Public m_PuntSeleccionat As Integer
     Public m_DadesTesatTotAcceptat As Boolean = False
 
+    Private Sub FrmTendons_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+
+        If Grafic IsNot Nothing Then Grafic.Dispose()
+
+    End Sub
+
     Private Sub FrmTendons_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         If m_DadesTesatTotAcceptat = True Then Button1.Enabled = True
