@@ -311,8 +311,8 @@ Public Class MDIParent1
         Dim l_llapis As New Pen(Color.White)
         l_llapis.Width = 2
 
-        ' Color.Empty has zero alpha, so anything drawn with this pen is fully transparent.
-        Dim l_llapisvermell As New Pen(Color.Empty)
+        ' This pen draws the X=0 and Y=0 reference lines in red.
+        Dim l_llapisvermell As New Pen(Color.Red)
         l_llapisvermell.Width = 1
 
         Dim l_llapislightgray As New Pen(Color.LightGray)
@@ -1241,6 +1241,7 @@ Public Class MDIParent1
     Private Sub GenerarInformeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenerarInformeToolStripMenuItem.Click
         FrmInformeFinal = New FrmInformeFinal
         FrmInformeFinal.ShowDialog()
+        FrmInformeFinal.Dispose()
     End Sub
 
     ''' <summary>
