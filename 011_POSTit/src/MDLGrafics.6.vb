@@ -144,7 +144,7 @@ Partial Module MdlGrafics
         ' Y, and ties keep the earlier span. PosicioYMaxima starts at 0, so if no value is
         ' positive, span 0 stays the reference.
         For aux1 = 0 To PrimerTram - 1
-            ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.CentreDeGravetatZ / 100
+            ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = If(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.K1 = TipusSeccio.Parabòlica, 0.15, MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.CentreDeGravetatZ / 100)
             PosicioYCentreGravetat = PosicioYBase + ValorCentreGravetatZSeccioAmbDistEsquerraNegativa
             If PosicioYCentreGravetat > PosicioYMaxima Then
                 PosicioYMaxima = PosicioYCentreGravetat
@@ -209,7 +209,7 @@ Partial Module MdlGrafics
                 For Punt = 0 To NumeroPunts - 2
                     ValorCentreGravetatZSeccioAmbDEsquerraInicial = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(d1inicial).Seccio.CentreDeGravetatZ / 100
                     TramDelPunt = MdlPrincipal.PuntDinsTram.EntrarDinsDelComponentDeLaColeccio(Punt).Tram.Denominacio - 1
-                    ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = MdlPrincipal.PuntDinsTram.EntrarDinsDelComponentDeLaColeccio(Punt).Tram.Seccio.CentreDeGravetatZ / 100
+                    ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = If(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.K1 = TipusSeccio.Parabòlica, 0.15, MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.CentreDeGravetatZ / 100)
 
                     If TramDelPunt = d1inicial Then
                         DeltaY = 0
@@ -450,8 +450,8 @@ Partial Module MdlGrafics
 
         PosicioYBase = YInicial + LongitudTotalEnY * MargeSuperior + (LongitudTotalEnY * AlçadaUtil - SolidMax) / 2 + SolidMax / 2
 
-        ' Same choice of reference span as in DibuixarTotsElsPuntsDeInflexió, except that
-        ' parabolic sections take a fixed 0.15 here.
+        ' Same choice of reference span as in DibuixarTotsElsPuntsDeInflexió, where
+        ' parabolic sections also take a fixed 0.15.
         For aux1 = 0 To NumeroTrams - 1
             Dim m_Seccio As CSeccio = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio
             If m_Seccio.K1 = TipusSeccio.Parabòlica Then
@@ -538,6 +538,8 @@ Partial Module MdlGrafics
         Next
 
         GraphicsTendons.DrawLines(Pluma, vect)
+        Pluma.Dispose()
+        GraphicsTendons.Dispose()
 
         DibuixarTotsElsPunts()
         DibuixarTotsElsPuntsDeInflexió()
@@ -618,6 +620,7 @@ Partial Module MdlGrafics
         DibuixatAmbPuntSeleccionat = False
         aux1 = 0
 
+        If Grafic1 IsNot Nothing Then Grafic1.Dispose()
         Grafic1 = FrmTendons.CreateGraphics
 
         NumeroTrams = MdlPrincipal.Trams.ComptarNumeroDeTrams
@@ -730,6 +733,7 @@ Partial Module MdlGrafics
 
                 Grafic1.DrawEllipse(ColorDeVora, CInt(PosicioX), CInt(PosicioY), CInt(MidaPunt), CInt(MidaPunt))
                 Grafic1.FillEllipse(Substratum, CInt(PosicioX), CInt(PosicioY), CInt(MidaPunt), CInt(MidaPunt))
+                ColorDeVora.Dispose()
 
                 CoordenadaXPunt = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(Tram).EntrarDinsLaColeccioDePuntsDiscretitzacio.EntrarDinsDelComponentDeLaColeccio(Punt).CoordenadaX
                 LongitudDelTram = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(Tram).Longitud
@@ -771,6 +775,7 @@ Partial Module MdlGrafics
                         PosicioYText = MdlPrincipal.TransformarYenYprima(YInicial + LongitudTotalEnY * MargeSuperior + (LongitudTotalEnY * AlçadaUtil - SolidMax) / 2 + SolidMax / 2 - DesplaçamentEtiqueta * LongitudTotalEnY, YFinal, YInicial, Height) + 10
 
                         Grafic1.DrawString(TextRatio, Tipus, ColorDeFons, CSng(PosicioXText), CSng(PosicioYText))
+                        ColorDeVora.Dispose()
                     Else
                         ' aux1 counts up to the point after the selected one, and the repaint
                         ' fires on that next pass.
@@ -780,6 +785,8 @@ Partial Module MdlGrafics
             Next
         Next
 
+        Tipus.Dispose()
+        Substratum.Dispose()
     End Sub
 
 
@@ -820,12 +827,19 @@ Partial Module MdlGrafics
         ' If neither flag is set, Grafic1 keeps its previous target, and if it was never
         ' assigned, Clear throws a NullReferenceException.
         If m_FormulariPrincipalActivat = True Then
+            If Grafic1 IsNot Nothing Then Grafic1.Dispose()
             Grafic1 = FrmPrincipal.CreateGraphics
         ElseIf m_FormulariTendonsActivat = True Then
+            If Grafic1 IsNot Nothing Then Grafic1.Dispose()
             Grafic1 = FrmTendons.CreateGraphics
         End If
 
         Grafic1.Clear(Color.White)
+        PiasPintor.Dispose()
+        PiasPintor2.Dispose()
+        Substratum1.Dispose()
+        Substratum2.Dispose()
+        Substratum3.Dispose()
     End Sub
 
 End Module
