@@ -99,9 +99,11 @@ Partial Module MdlGrafics
         ' Grafic1 is the only surface drawn on. If neither flag is set, it keeps whatever it held
         ' before this call.
         If m_FormulariPrincipalActivat = True Then
+            If Grafic1 IsNot Nothing Then Grafic1.Dispose()
             Grafic1 = FrmPrincipal.CreateGraphics
 
         ElseIf m_FormulariTendonsActivat = True Then
+            If Grafic1 IsNot Nothing Then Grafic1.Dispose()
             Grafic1 = FrmTendons.CreateGraphics
 
         End If
@@ -282,6 +284,8 @@ Partial Module MdlGrafics
             RectGP.AddLine(coord4, coord)
             reg = New Region(RectGP)
             Grafic1.FillRegion(RectangleBrush, reg)
+            reg.Dispose()
+            RectGP.Dispose()
 
             ' The axes origin is 0.035 × AmpleFormulari from XinicialdelDibuix, on the box's
             ' centre line. The blue line runs to 0.06, and the green line runs 0.036 ×
@@ -572,8 +576,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 2 Then
                     ' This fills two bands: BrushColor from the +CentreCosSuperior edge to RadiNu,
@@ -600,8 +607,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -620,8 +630,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 3 Then
                     Dim RadiNu As Double
@@ -651,8 +664,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -671,8 +687,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor2, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -691,8 +710,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 4 Then
                     Dim RadiNu As Double
@@ -721,8 +743,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -741,8 +766,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -761,8 +789,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 5 Then
                     ' K1 values 5 and 6 fill the whole outline with the darkest brush, the same as
@@ -785,8 +816,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 6 Then
                     PuntSeccio1 = New PointF
@@ -807,8 +841,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                 End If
 
             ElseIf p > 0 Then
@@ -995,8 +1032,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 2 Then
                     Dim RadiNu As Double
@@ -1019,8 +1059,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -1039,8 +1082,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 3 Then
                     Dim RadiNu As Double
@@ -1065,8 +1111,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -1085,8 +1134,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor2, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -1105,8 +1157,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 4 Then
                     Dim RadiNu As Double
@@ -1131,8 +1186,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -1151,8 +1209,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                     PuntSeccio1 = New PointF
                     PuntSeccio2 = New PointF
                     PuntSeccio3 = New PointF
@@ -1171,8 +1232,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 5 Then
                     PuntSeccio1 = New PointF
@@ -1193,8 +1257,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
 
                 ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(p).Seccio.K1 = 6 Then
                     PuntSeccio1 = New PointF
@@ -1215,8 +1282,11 @@ Partial Module MdlGrafics
                     CamiSeccio.AddLine(PuntSeccio2, PuntSeccio3)
                     CamiSeccio.AddLine(PuntSeccio3, PuntSeccio4)
                     CamiSeccio.AddLine(PuntSeccio4, PuntSeccio1)
+                    RegioSeccio.Dispose()
                     RegioSeccio = New Region(CamiSeccio)
                     Grafic1.FillRegion(BrushColor3, RegioSeccio)
+                    RegioSeccio.Dispose()
+                    CamiSeccio.Dispose()
                 End If
 
             End If
