@@ -14,6 +14,7 @@ Partial Module MdlGrafics
     Public Sub DibuixarNusArticulat(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmPrincipal.CreateGraphics
+        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -143,6 +144,13 @@ Partial Module MdlGrafics
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
 
+        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
+        ParamGrafic.Dispose()
+        ConfiguracioPen.Dispose()
+        SolidBrush1.Dispose()
+        GraphicsPath1.Dispose()
+        Regio.Dispose()
+
     End Sub
 
 
@@ -167,6 +175,7 @@ Partial Module MdlGrafics
         ColorTram = System.Drawing.Color.FromArgb(180, 210, 240, 70)
 
         ParamGrafic = FrmTendons.CreateGraphics
+        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
 
         If m_FormulariPrincipalActivat = True Then
 
@@ -236,6 +245,9 @@ Partial Module MdlGrafics
 
         ParamGrafic.DrawLine(ConfiguracioPen, Fixe1, Fixe3, Fixe1, Fixe4)
 
+        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
+        ParamGrafic.Dispose()
+        ConfiguracioPen.Dispose()
 
     End Sub
 
@@ -247,6 +259,7 @@ Partial Module MdlGrafics
     Public Sub DibuixarPilarInferiorNusDret(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmTendons.CreateGraphics
+        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -382,6 +395,13 @@ Partial Module MdlGrafics
         CoordX2 = CoordX + 2 * (RadiRotula * AlturaFormulari)
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
+
+        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
+        ParamGrafic.Dispose()
+        ConfiguracioPen.Dispose()
+        SolidBrush1.Dispose()
+        GraphicsPath1.Dispose()
+        Regio.Dispose()
     End Sub
 
     ''' <summary>
@@ -391,6 +411,7 @@ Partial Module MdlGrafics
     Public Sub DibuixarPilarInferiorNusEsquerra(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmTendons.CreateGraphics
+        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -519,6 +540,13 @@ Partial Module MdlGrafics
         CoordX2 = CoordX + RadiRotula * AlturaFormulari
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
+
+        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
+        ParamGrafic.Dispose()
+        ConfiguracioPen.Dispose()
+        SolidBrush1.Dispose()
+        GraphicsPath1.Dispose()
+        Regio.Dispose()
     End Sub
 
 
@@ -529,6 +557,7 @@ Partial Module MdlGrafics
     Public Sub DibuixarPilarSuperiorNusDret(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmTendons.CreateGraphics
+        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -655,6 +684,13 @@ Partial Module MdlGrafics
         CoordX2 = CoordX + 2 * (RadiRotula * AlturaFormulari)
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
+
+        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
+        ParamGrafic.Dispose()
+        ConfiguracioPen.Dispose()
+        SolidBrush1.Dispose()
+        GraphicsPath1.Dispose()
+        Regio.Dispose()
     End Sub
 
     ''' <summary>
@@ -664,6 +700,7 @@ Partial Module MdlGrafics
     Public Sub DibuixarPilarSuperiorNusEsquerra(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmTendons.CreateGraphics
+        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -790,6 +827,13 @@ Partial Module MdlGrafics
         CoordX2 = CoordX + RadiRotula * AlturaFormulari
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
+
+        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
+        ParamGrafic.Dispose()
+        ConfiguracioPen.Dispose()
+        SolidBrush1.Dispose()
+        GraphicsPath1.Dispose()
+        Regio.Dispose()
     End Sub
 
 End Module
