@@ -124,8 +124,10 @@ Partial Module MdlGrafics
         ' m_FormulariPrincipalActivat is always tested first, here and for the pen and fill
         ' colours, so if both flags are set the main window wins.
         If m_FormulariPrincipalActivat Then
+            x.Dispose()
             x = FrmPrincipal.CreateGraphics
         ElseIf m_FormulariTendonsActivat Then
+            x.Dispose()
             x = FrmTendons.CreateGraphics
         End If
 
@@ -781,15 +783,16 @@ Partial Module MdlGrafics
 
             BT = ClasseTrams.EntrarDinsDelComponentDeLaColeccio(Tram).Seccio.K2
 
-            ' Both offsets are added before the transform, in the same units as marx..marxmax. The
-            ' corner passed on is section point (K2 - 45, K2 + 4), while the circle itself is a
-            ' fixed 50 x 50 pixels whatever K2 is.
-            maryetallada = TransformarYenYprima(mary + (C2 - C2 * C2Y) - (C2 * mar_sup - BT) / 2 + 4, marymax, mary, alt)
-            alambxetallada = TransformarXenXprima(marx + (C1 - C1 * C2X) - (C1 * altPXlessim - BT) / 2 - 45, marxmax, marx, ample)
+            ' The circle is bounded by section points (0, 0) and (K2, K2), transformed like the
+            ' other shapes, so it scales with K2 and stays on the section band.
+            maryetallada = TransformarYenYprima(mary + C2 * ampPXlessim + (C2 * mar_sup - BT) / 2, marymax, mary, alt)
+            maryetallada2 = TransformarYenYprima(mary + (C2 - C2 * C2Y) - (C2 * mar_sup - BT) / 2, marymax, mary, alt)
+            marxetallada = TransformarXenXprima(marx + C1 * mar_esq + (C1 * altPXlessim - BT) / 2, marxmax, marx, ample)
+            alambxetallada = TransformarXenXprima(marx + (C1 - C1 * C2X) - (C1 * altPXlessim - BT) / 2, marxmax, marx, ample)
 
-            ' The same corner and 50 x 50 size are used for the fill below, so outline and fill
-            ' stay on the same circle.
-            x.DrawEllipse(lapiz, New Rectangle(New Point(CInt(alambxetallada), CInt(maryetallada)), New Size(50, 50)))
+            ' The same bounds are used for the fill below, so outline and fill stay on the same
+            ' circle.
+            x.DrawEllipse(lapiz, New Rectangle(CInt(Min(marxetallada, alambxetallada)), CInt(Min(maryetallada, maryetallada2)), CInt(Abs(alambxetallada - marxetallada)), CInt(Abs(maryetallada2 - maryetallada))))
 
             'Configuración del área relleno sección
             barraonze = New SolidBrush(Color.AliceBlue)
@@ -804,12 +807,35 @@ Partial Module MdlGrafics
             End If
 
             'Rellenamos la elipse
-            x.FillEllipse(barraonze, New Rectangle(New Point(CInt(alambxetallada), CInt(maryetallada)), New Size(50, 50)))
+            x.FillEllipse(barraonze, New Rectangle(CInt(Min(marxetallada, alambxetallada)), CInt(Min(maryetallada, maryetallada2)), CInt(Abs(alambxetallada - marxetallada)), CInt(Abs(maryetallada2 - maryetallada))))
 
         ElseIf ClasseTrams.EntrarDinsDelComponentDeLaColeccio(Tram).Seccio.K1 = 6 Then 'hormigón celular
 
         End If
 
+        AlliberarObjecte(areaPerOmplir)
+        AlliberarObjecte(HIJO)
+        AlliberarObjecte(barra)
+        AlliberarObjecte(areaPerOmplirgotancats)
+        AlliberarObjecte(HIJOgotancats)
+        AlliberarObjecte(barragotancats)
+        AlliberarObjecte(areaPerOmplirsuper)
+        AlliberarObjecte(HIJOsupers)
+        AlliberarObjecte(barrasuper)
+        AlliberarObjecte(areaPerOmplirpi)
+        AlliberarObjecte(HIJOpi)
+        AlliberarObjecte(barrapi)
+        AlliberarObjecte(barraonze)
+        AlliberarObjecte(lapiz)
+        AlliberarObjecte(lapiz2)
+        AlliberarObjecte(x)
+
+    End Sub
+
+    Private Sub AlliberarObjecte(ByVal objecte As IDisposable)
+        If objecte IsNot Nothing Then
+            objecte.Dispose()
+        End If
     End Sub
 
 End Module
