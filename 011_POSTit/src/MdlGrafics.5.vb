@@ -52,6 +52,7 @@ Partial Module MdlGrafics
         ' CreateGraphics paints straight onto FrmTendons and nothing is retained. The next repaint
         ' of that form erases the marker, so every point must be redrawn after the form is
         ' invalidated. Grafic1 is replaced on each call.
+        If Grafic1 IsNot Nothing Then Grafic1.Dispose()
         Grafic1 = FrmTendons.CreateGraphics
         Punts = MdlPrincipal.Trams.ComptarNumeroDeTrams()
 
@@ -168,7 +169,7 @@ Partial Module MdlGrafics
 
 
         'IMPRESIó DEL NÚMERO DE PUNT---------------------
-        Dim myFont As Font = New Font(New FontFamily("arial"), 10)
+        Dim myFont As Font = New Font("arial", 10)
         Dim myBrush As Brush = Brushes.AliceBlue
         myBrush = ColorCotes
         CharlaEnMarge = CStr(NumeroPunt)
@@ -179,6 +180,9 @@ Partial Module MdlGrafics
         aux3 = MdlPrincipal.TransformarXenXprima(X_ZERO_PRIMA + FACTORX_PIXELS_METRES * sngEscalaB + (FACTORX_PIXELS_METRES * sngEscalaC - AMPLA_REAL) / 2 + CoorX, X_FINAL_PRIMA, X_ZERO_PRIMA, AMPLADA_GRAFICA_INICIAL) + 10
         aux4 = MdlPrincipal.TransformarYenYprima(Y_ZERO_PRIMA + FACTORY_PIXELS_METRES * sngEscalaA + (FACTORY_PIXELS_METRES * sngEscalaEy - ALÇADA_REAL) / 2 + ALÇADA_REAL / 2 + CENTRE_GRAVETAT_Z - CoordZ, Y_FINAL_PRIMA, Y_ZERO_PRIMA, ALÇADA_GRAFICA_INICIAL) - 20
         Grafic1.DrawString(CharlaEnMarge, myFont, myBrush, CSng(aux3), CSng(aux4))
+        myFont.Dispose()
+        Pencil.Dispose()
+        color2.Dispose()
 
 
     End Sub
@@ -225,6 +229,7 @@ Partial Module MdlGrafics
         color2.Color = Color
         ' Like every drawing sub, this replaces Grafic1 and paints straight onto FrmTendons, so
         ' nothing survives a repaint.
+        If Grafic1 IsNot Nothing Then Grafic1.Dispose()
         Grafic1 = FrmTendons.CreateGraphics
         Punts = MdlPrincipal.Trams.ComptarNumeroDeTrams()
 
@@ -320,7 +325,7 @@ Partial Module MdlGrafics
 
 
         'IMPRESIó DEL NÚMERO DE PUNT---------------------
-        Dim myFont As Font = New Font(New FontFamily("arial"), 10)
+        Dim myFont As Font = New Font("arial", 10)
         Dim myBrush As Brush = Brushes.AliceBlue
         myBrush = ColorCotes
         CharlaEnMarge = CStr(NumeroPunt)
@@ -329,6 +334,9 @@ Partial Module MdlGrafics
         aux3 = MdlPrincipal.TransformarXenXprima(X_ZERO_PRIMA + FACTORX_PIXELS_METRES * sngEscalaB + (FACTORX_PIXELS_METRES * sngEscalaC - AMPLA_REAL) / 2 + CoorX, X_FINAL_PRIMA, X_ZERO_PRIMA, AMPLADA_GRAFICA_INICIAL) + 10
         aux4 = MdlPrincipal.TransformarYenYprima(Y_ZERO_PRIMA + FACTORY_PIXELS_METRES * sngEscalaA + (FACTORY_PIXELS_METRES * sngEscalaEy - ALÇADA_REAL) / 2 + ALÇADA_REAL / 2 + CENTRE_GRAVETAT_Z - CoordZ, Y_FINAL_PRIMA, Y_ZERO_PRIMA, ALÇADA_GRAFICA_INICIAL) - 20
         Grafic1.DrawString(CharlaEnMarge, myFont, myBrush, CSng(aux3), CSng(aux4))
+        myFont.Dispose()
+        Pencil.Dispose()
+        color2.Dispose()
 
     End Sub
     ''' <summary>
@@ -370,6 +378,7 @@ Partial Module MdlGrafics
         Dim sngEscalaEy As Double
         '****************************************************
         color2.Color = Color
+        If Grafic1 IsNot Nothing Then Grafic1.Dispose()
         Grafic1 = FrmTendons.CreateGraphics
         Punts = MdlPrincipal.Trams.ComptarNumeroDeTrams()
 
@@ -463,7 +472,7 @@ Partial Module MdlGrafics
 
 
         'IMPRESIó DEL NÚMERO DE PUNT---------------------
-        Dim myFont As Font = New Font(New FontFamily("arial"), 10)
+        Dim myFont As Font = New Font("arial", 10)
         Dim myBrush As Brush = Brushes.AliceBlue
         myBrush = ColorCotes
         CharlaEnMarge = CStr(NumeroPunt)
@@ -472,6 +481,9 @@ Partial Module MdlGrafics
         aux3 = MdlPrincipal.TransformarXenXprima(X_ZERO_PRIMA + FACTORX_PIXELS_METRES * sngEscalaB + (FACTORX_PIXELS_METRES * sngEscalaC - AMPLA_REAL) / 2 + CoorX, X_FINAL_PRIMA, X_ZERO_PRIMA, AMPLADA_GRAFICA_INICIAL) + 10
         aux4 = MdlPrincipal.TransformarYenYprima(Y_ZERO_PRIMA + FACTORY_PIXELS_METRES * sngEscalaA + (FACTORY_PIXELS_METRES * sngEscalaEy - ALÇADA_REAL) / 2 + ALÇADA_REAL / 2 + CENTRE_GRAVETAT_Z - CoordZ, Y_FINAL_PRIMA, Y_ZERO_PRIMA, ALÇADA_GRAFICA_INICIAL) - 20
         Grafic1.DrawString(CharlaEnMarge, myFont, myBrush, CSng(aux3), CSng(aux4))
+        myFont.Dispose()
+        Pencil.Dispose()
+        color2.Dispose()
 
     End Sub
 
@@ -512,6 +524,7 @@ Partial Module MdlGrafics
         Dim sngEscalaEy As Double
         '****************************************************
         color2.Color = ColorShadow
+        If Grafic1 IsNot Nothing Then Grafic1.Dispose()
         Grafic1 = FrmTendons.CreateGraphics
         Punts = MdlPrincipal.Trams.ComptarNumeroDeTrams()
 
@@ -609,6 +622,8 @@ Partial Module MdlGrafics
         ' of the point.
         Grafic1.DrawEllipse(Pencil, CSng(x), CSng(y), 6, 6)
         Grafic1.FillEllipse(color2, CSng(x), CSng(y), 6, 6)
+        Pencil.Dispose()
+        color2.Dispose()
     End Sub
     ''' <summary>
     ''' Draws every point of PuntDinsTram in collection order in BlueViolet. Labels show the
