@@ -74,14 +74,14 @@ Partial Module MdlGrafics
 
         For aux1 = 0 To PrimerTram - 1
             DistanciaTotal = DistanciaTotal + MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Longitud
-            ' The vertical scale comes from the deepest span: K2 / 100 for rectangular
-            ' sections, K3 / 100 for other non-parabolic ones, and a fixed 0.3 for parabolic
+            ' The vertical scale comes from the deepest span: K2 / 100 for circular
+            ' sections, K3 / 100 for the others except generic ones, and a fixed 0.3 for generic
             ' ones. With no spans, SolidMax and DistanciaTotal stay 0 and all extents collapse
             ' to zero.
             Dim m_Seccio As CSeccio = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio
-            If m_Seccio.K1 = TipusSeccio.Rectangular Then
+            If m_Seccio.K1 = TipusSeccio.Circular Then
                 Solid2Tram = CDbl(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.K2 / 100)
-            ElseIf m_Seccio.K1 = TipusSeccio.Parabòlica Then
+            ElseIf m_Seccio.K1 = TipusSeccio.Generica Then
                 Solid2Tram = 0.3
             Else
                 Solid2Tram = CDbl(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.K3 / 100)
@@ -144,7 +144,7 @@ Partial Module MdlGrafics
         ' Y, and ties keep the earlier span. PosicioYMaxima starts at 0, so if no value is
         ' positive, span 0 stays the reference.
         For aux1 = 0 To PrimerTram - 1
-            ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = If(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.K1 = TipusSeccio.Parabòlica, 0.15, MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.CentreDeGravetatZ / 100)
+            ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = If(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.K1 = TipusSeccio.Generica, 0.15, MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.CentreDeGravetatZ / 100)
             PosicioYCentreGravetat = PosicioYBase + ValorCentreGravetatZSeccioAmbDistEsquerraNegativa
             If PosicioYCentreGravetat > PosicioYMaxima Then
                 PosicioYMaxima = PosicioYCentreGravetat
@@ -209,7 +209,7 @@ Partial Module MdlGrafics
                 For Punt = 0 To NumeroPunts - 2
                     ValorCentreGravetatZSeccioAmbDEsquerraInicial = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(d1inicial).Seccio.CentreDeGravetatZ / 100
                     TramDelPunt = MdlPrincipal.PuntDinsTram.EntrarDinsDelComponentDeLaColeccio(Punt).Tram.Denominacio - 1
-                    ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = If(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.K1 = TipusSeccio.Parabòlica, 0.15, MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.CentreDeGravetatZ / 100)
+                    ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = If(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.K1 = TipusSeccio.Generica, 0.15, MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.CentreDeGravetatZ / 100)
 
                     If TramDelPunt = d1inicial Then
                         DeltaY = 0
@@ -371,9 +371,9 @@ Partial Module MdlGrafics
         For aux1 = 0 To NumeroTrams - 1
             DistanciaTotal = DistanciaTotal + MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Longitud
             Dim m_Seccio As CSeccio = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio
-            If m_Seccio.K1 = TipusSeccio.Rectangular Then
+            If m_Seccio.K1 = TipusSeccio.Circular Then
                 Solid2Tram = CDbl(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.K2 / 100)
-            ElseIf m_Seccio.K1 = TipusSeccio.Parabòlica Then
+            ElseIf m_Seccio.K1 = TipusSeccio.Generica Then
                 Solid2Tram = 0.3
             Else
                 Solid2Tram = CDbl(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.K3 / 100)
@@ -451,10 +451,10 @@ Partial Module MdlGrafics
         PosicioYBase = YInicial + LongitudTotalEnY * MargeSuperior + (LongitudTotalEnY * AlçadaUtil - SolidMax) / 2 + SolidMax / 2
 
         ' Same choice of reference span as in DibuixarTotsElsPuntsDeInflexió, where
-        ' parabolic sections also take a fixed 0.15.
+        ' generic sections also take a fixed 0.15.
         For aux1 = 0 To NumeroTrams - 1
             Dim m_Seccio As CSeccio = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio
-            If m_Seccio.K1 = TipusSeccio.Parabòlica Then
+            If m_Seccio.K1 = TipusSeccio.Generica Then
                 ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = 0.15
             Else
                 ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.CentreDeGravetatZ / 100
@@ -473,7 +473,7 @@ Partial Module MdlGrafics
         For Punt = 0 To NumeroDePuntsTendo - 1
             TramDelPunt = MdlPrincipal.PuntDinsTram.EntrarDinsDelComponentDeLaColeccio(Punt).Tram.Denominacio - 1
             Dim m_Seccio As CSeccio = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio
-            If m_Seccio.K1 = TipusSeccio.Parabòlica Then
+            If m_Seccio.K1 = TipusSeccio.Generica Then
                 ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = 0.15
             Else
                 ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.CentreDeGravetatZ / 100
@@ -629,9 +629,9 @@ Partial Module MdlGrafics
         For IndexTram = 0 To NumeroTrams - 1
             DistanciaTotal = DistanciaTotal + MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(IndexTram).Longitud
             Dim m_Seccio As CSeccio = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(IndexTram).Seccio
-            If m_Seccio.K1 = TipusSeccio.Rectangular Then
+            If m_Seccio.K1 = TipusSeccio.Circular Then
                 Solid2Tram = CDbl(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(IndexTram).Seccio.K2 / 100)
-            ElseIf m_Seccio.K1 = TipusSeccio.Parabòlica Then
+            ElseIf m_Seccio.K1 = TipusSeccio.Generica Then
                 Solid2Tram = 0.3
             Else
                 Solid2Tram = CDbl(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(IndexTram).Seccio.K3 / 100)
