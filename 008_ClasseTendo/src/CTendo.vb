@@ -1299,7 +1299,7 @@ Public Class CTendo
         Dim NumTrams As Integer = CInt(Trams.ComptarNumeroDeTrams)
         Dim ForcaRemanent As Double
         Dim IdxFinal As Integer
-        Dim TermeRelaxacio, TermeRetraccio, CoefRelaxacio, CoefSeguretat, EdatFinal, EdatCarrega As Double
+        Dim TermeRelaxacio, TermeRetraccio, CoefRelaxacio, CoeficientS, EdatFinal, EdatCarrega As Double
         Dim IdxTram As Integer
         Dim EdatRetraccio, Perimetre As Double
 
@@ -1320,7 +1320,7 @@ Public Class CTendo
             Fck = CDbl(Trams.EntrarDinsDelComponentDeLaColeccio(IdxTram).Material.fckA28Dies)
 
             'Coeficient de seguretat
-            CoefSeguretat = CDbl(Trams.EntrarDinsDelComponentDeLaColeccio(IdxTram).Material.CoeficientS)
+            CoeficientS = CDbl(Trams.EntrarDinsDelComponentDeLaColeccio(IdxTram).Material.CoeficientS)
 
             'Data de posada en càrrega
             EdatCarrega = CDbl(EdatDePostEnCarrega)
@@ -1366,13 +1366,13 @@ Public Class CTendo
 
                     ' These coefficients depend only on the tram, not on the row; each row
                     ' recomputes them with the same inputs.
-                    CoefEquivalencia = ModulAcer / Formigo.CalcularModulDeDeformacioLongitudinal(EdatFinal, CoefSeguretat, ModulFormigo)
-                    CoefFluencia = Formigo.CalcularCoeficientFluencia(Fck, Humitat, AreaSeccio, Perimetre, EdatCarrega, EdatFinal, CoefSeguretat)
+                    CoefEquivalencia = ModulAcer / Formigo.CalcularModulDeDeformacioLongitudinal(EdatFinal, CoeficientS, ModulFormigo)
+                    CoefFluencia = Formigo.CalcularCoeficientFluencia(Fck, Humitat, AreaSeccio, Perimetre, EdatCarrega, EdatFinal, CoeficientS)
                     ' The concrete stress at the tendon is taken as the given fraction of fck, so
                     ' this term is -n·φ·fraction·fck.
                     TermeFluencia = -(CoefEquivalencia * CoefFluencia * (TanPerUTensioFormigoAlCDGArmaduresActives * Fck))
 
-                    CoefRetraccio = Formigo.CalcularCoeficientRetraccioEstructuresAlAire(Fck, Humitat, AreaSeccio, Perimetre, EdatRetraccio, EdatFinal, CoefSeguretat)
+                    CoefRetraccio = Formigo.CalcularCoeficientRetraccioEstructuresAlAire(Fck, Humitat, AreaSeccio, Perimetre, EdatRetraccio, EdatFinal, CoeficientS)
                     TermeRetraccio = ModulAcer * CoefRetraccio
 
                     ForcaRemanent = m_MatriuDeForcesRemanentsDespresDeTotElFregament(Idx, 1)
@@ -1405,11 +1405,11 @@ Public Class CTendo
 
                 For Idx = IdxInici To IdxFinal
 
-                    CoefEquivalencia = ModulAcer / Formigo.CalcularModulDeDeformacioLongitudinal(EdatFinal, CoefSeguretat, ModulFormigo)
-                    CoefFluencia = Formigo.CalcularCoeficientFluencia(Fck, Humitat, AreaSeccio, Perimetre, EdatCarrega, EdatFinal, CoefSeguretat)
+                    CoefEquivalencia = ModulAcer / Formigo.CalcularModulDeDeformacioLongitudinal(EdatFinal, CoeficientS, ModulFormigo)
+                    CoefFluencia = Formigo.CalcularCoeficientFluencia(Fck, Humitat, AreaSeccio, Perimetre, EdatCarrega, EdatFinal, CoeficientS)
                     TermeFluencia = -(CoefEquivalencia * CoefFluencia * (TanPerUTensioFormigoAlCDGArmaduresActives * Fck))
 
-                    CoefRetraccio = Formigo.CalcularCoeficientRetraccioEstructuresAlAire(Fck, Humitat, AreaSeccio, Perimetre, EdatRetraccio, EdatFinal, CoefSeguretat)
+                    CoefRetraccio = Formigo.CalcularCoeficientRetraccioEstructuresAlAire(Fck, Humitat, AreaSeccio, Perimetre, EdatRetraccio, EdatFinal, CoeficientS)
                     TermeRetraccio = ModulAcer * CoefRetraccio
 
                     ForcaRemanent = m_MatriuDeForcesRemanentsDespresDeTotElFregament(Idx, 1)
