@@ -652,7 +652,7 @@ Public Class FrmTendons
         Dim RepartDelsPunts As Double
         Dim m As Integer
         Dim n As Integer
-        Dim QuantsPuntsHiHa As Integer
+        Dim QuantsTramsHiHa As Integer
         Dim PreuDeLaX, PreuDeLaRelX, DistPunts, YY00Max As Double
         Dim OrdenDelsPunts As Integer
         Dim z As Integer
@@ -787,12 +787,11 @@ Public Class FrmTendons
                 End If
             Next
 
-            ' QuantsPuntsHiHa holds the number of tramos, not of points.
-            QuantsPuntsHiHa = Trams.ComptarNumeroDeTrams
+            QuantsTramsHiHa = Trams.ComptarNumeroDeTrams
 
             ' At the last division of a tram, the marker moves to the first point of the next
             ' tram. On the last tram it stays where it is.
-            If OrdenDelPunt = m_PartsADividirElsTrams And TramQueLiPertoca = QuantsPuntsHiHa - 1 Then
+            If OrdenDelPunt = m_PartsADividirElsTrams And TramQueLiPertoca = QuantsTramsHiHa - 1 Then
 
                 TramQueLiPertoca = TramQueLiPertoca
                 DibuixarPuntsOrientatiusPerAfegirPunt(m_PuntSeleccionat, TramQueLiPertoca, SumatoriDeLlargs)
