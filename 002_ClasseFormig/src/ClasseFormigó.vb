@@ -266,7 +266,6 @@ Public Class CFormigó
         Dim E As Double
         Dim t0 As Integer
         Dim t As Integer
-        Dim S As Double
         Dim fck As Double
         Dim I0 As Double
         Dim PHI_0 As Double
@@ -280,7 +279,6 @@ Public Class CFormigó
         t = EdatQueVolemEstudiar
         Ac = SeccioTransversal
         u = Perimetre
-        S = CoeficientS
 
         ' Strength is taken at 28 days, not at the studied age t or loading age t0.
         fck = fck28 / 1000000
@@ -317,7 +315,6 @@ Public Class CFormigó
         Dim E As Double
         Dim t0 As Integer
         Dim t As Integer
-        Dim S As Double
         Dim fck As Double
         Dim B28i As Double
         Dim B28f As Double
@@ -329,7 +326,6 @@ Public Class CFormigó
         t = EdatInstantAEvaluar
         Ac = SeccioTransversal
         u = Perimetre
-        S = CoeficientS
 
 
         fck = fck28 / 1000000
@@ -359,7 +355,6 @@ Public Class CFormigó
         Dim E As Double
         Dim t0 As Integer
         Dim t As Integer
-        Dim S As Double
         Dim fck As Double
         Dim B28i As Double
         Dim B28f As Double
@@ -371,7 +366,6 @@ Public Class CFormigó
         t = EdatInstantAEvaluar
         Ac = SeccioTransversal
         u = Perimetre
-        S = CoeficientS
 
         fck = fck28 / 1000000
 
