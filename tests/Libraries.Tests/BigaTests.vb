@@ -2,8 +2,8 @@ Imports Xunit
 Imports ClasseBiga
 
 ''' <summary>
-''' 007: CBiga on the configuration it solves, cantilevers at both ends: cantilever a1 – span L
-''' fixed into both joints – cantilever a2, built as 007's MdlPrincipal builds its beam. CTram
+''' ClasseBiga: CBiga on the configuration it solves, cantilevers at both ends: cantilever a1 – span L
+''' fixed into both joints – cantilever a2, built as ClasseBiga's MdlPrincipal builds its beam. CTram
 ''' takes the load per metre as Seccio.Area × Formigo.Densitat: a 0.30 × 0.60 m rectangle
 ''' (A = 0.18 m²) with Densitat 25 gives w = 4.5. Moments are sagging-positive.
 ''' The beam is statically determinate: M = -w·s²/2 at a distance s from a free end; in the span,

@@ -2,7 +2,7 @@ Imports Xunit
 Imports ClasseFormigó
 
 ''' <summary>
-''' 002: the time-dependent properties of CFormigó, for an HA-30 concrete (fck = 30e6 Pa,
+''' ClasseFormigó: the time-dependent properties of CFormigó, for an HA-30 concrete (fck = 30e6 Pa,
 ''' E28 = 30e9 Pa, normal cement s = 0.25), in the units CTendo passes them (Pa, m², m, % RH, days).
 ''' Expected values are worked independently from the EHE / MC-90 formulas the code follows:
 ''' βcc(t) = exp(s·(1 - √(28/t))), E(t) = √βcc(t)·E28, fck(t) = βcc(t)·(fck + 8) - 8 (MPa).

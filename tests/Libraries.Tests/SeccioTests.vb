@@ -2,7 +2,7 @@ Imports Xunit
 Imports Clase_Seccio
 
 ''' <summary>
-''' 004: the six section types, added through CColSeccio's Afegir* methods with the arguments in
+''' Clase_Seccio: the six section types, added through CColSeccio's Afegir* methods with the arguments in
 ''' the order FrmSeccions passes them (cm). Expected values are worked by hand from the parts of
 ''' each shape: A = Σ b·h, c = Σ b·h·y / A (depth below the top edge),
 ''' Iy = Σ (b·h³/12 + b·h·(y - c)²) about the horizontal axis, Iz = Σ h·b³/12.

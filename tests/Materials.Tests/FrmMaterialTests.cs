@@ -15,7 +15,7 @@ namespace Materials.Tests
 
         static readonly string Cataleg = Path.GetDirectoryName(typeof(FrmMaterialTests).Assembly.Location);
 
-        // Opened as 011 opens it: the caller's Load handler fills the lists after the form's own.
+        // Opened as POSTit opens it: the caller's Load handler fills the lists after the form's own.
         static FrmMaterial Obrir(string carpetaDades)
         {
             AppDomain.CurrentDomain.SetData("DataDirectory", carpetaDades);

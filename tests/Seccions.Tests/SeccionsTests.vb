@@ -2,7 +2,7 @@ Imports Xunit
 Imports ClasseFrmSeccions
 
 ''' <summary>
-''' 001: FrmSeccions as 011 uses it. Its toolbar opens each section form modally; the form is filled
+''' ClasseFrmSeccions: FrmSeccions as POSTit uses it. Its toolbar opens each section form modally; the form is filled
 ''' and accepted (Button1), and the section lands in FrmSeccions.Seccio. The modal forms are driven
 ''' from WinForms timers, which keep ticking inside their message loops. Every warning that appears
 ''' is recorded and answered with its first button, as a user would.
@@ -130,7 +130,7 @@ Public Class SeccionsTests
     End Sub
 
     ''' <summary>
-    ''' With a rectangle already loaded (as 011 loads its sections), a T whose width is typed as 5
+    ''' With a rectangle already loaded (as POSTit loads its sections), a T whose width is typed as 5
     ''' without Enter is refused with FrmAvis2. The form is then closed with its X: nothing is stored
     ''' and the tree keeps its node.
     ''' </summary>

@@ -2,11 +2,11 @@ Imports Xunit
 Imports ClasseTendo
 
 ''' <summary>
-''' 008: CTendo driven as 011 drives it. Two spans of 10 m, both a 30 × 60 cm rectangle of HA-30,
+''' ClasseTendo: CTendo driven as POSTit drives it. Two spans of 10 m, both a 30 × 60 cm rectangle of HA-30,
 ''' nodes from CColNusos and spans from CColTram as FrmPrincipal builds them, the tendon points
 ''' that AfegirPuntsInicials lays out (depth below the top face: half depth at the ends, 0.05
 ''' cover at mid-span and over the inner support), moved to beam X and copied into the CTendo as
-''' DibuixarTraçatDelsTendons does, with 011's defaults: μ = 0.2, k = 0.002 /m, P0 = 1e6 N from
+''' DibuixarTraçatDelsTendons does, with POSTit's defaults: μ = 0.2, k = 0.002 /m, P0 = 1e6 N from
 ''' the left, wedge slip 0.006 m, Ap = 0.001 m², Simpson 20, precision 0.001. The grid count, a
 ''' program option, is 41 so that the grid (every 0.5 m) holds the inflexion joins too.
 ''' Ep = 1.95e11 Pa and relaxation 0.03 are what FrmDadesTendo takes from the active steel.
@@ -141,7 +141,7 @@ Public Class TendoTests
     End Sub
 
     ' Hand check at x = 5 (e = 0.55 - 0.30 = 0.25 m; A = 0.18 m², I = 0.3·0.6³/12 = 0.0054 m⁴,
-    ' u = 1.8 m), t0 = 28, t = 36500 days, HR 80 %, s = 0.25, 011's defaults σc = 0.15·fck and χ = 1.
+    ' u = 1.8 m), t0 = 28, t = 36500 days, HR 80 %, s = 0.25, POSTit's defaults σc = 0.15·fck and χ = 1.
     ' EHE by hand, with the 28-day fck = 30 MPa: e = 2A/u = 200 mm,
     ' φ = βH·β(fcm)·β(t0)·βc = 1.3454·2.7253·0.48845·0.99436 = 1.7809,
     ' εcs = -1.55·(1 - 0.8³)·(570 - 5·30)e-6·√(36472/(0.035·200² + 36472)) = -3.1176e-4,

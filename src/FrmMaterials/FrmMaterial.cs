@@ -394,7 +394,7 @@ public class FrmMaterial : System.Windows.Forms.Form
     public global::ClasseAcerPassiu.CColAcerPassiu ClasseAcerPassiu = new global::ClasseAcerPassiu.CColAcerPassiu();
     public bool m_TotEstaAcceptat;
 
-    // Bases de dades dels materials, as 011's settings name them: |DataDirectory| is the folder of
+    // Bases de dades dels materials, as POSTit's settings name them: |DataDirectory| is the folder of
     // the program.
     private const string m_ConnexioFormigo = "Data Source=|DataDirectory|/BaseDadesFormigó.mdb";
     private const string m_ConnexioAcerActiu = "Data Source=|DataDirectory|/BaseDadesAcerActiu.mdb";
