@@ -14,7 +14,6 @@ Partial Module MdlGrafics
     Public Sub DibuixarNusArticulat(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmPrincipal.CreateGraphics
-        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -39,12 +38,14 @@ Partial Module MdlGrafics
 
             ' CreateGraphics draws straight onto the window, so the symbol is lost the next time
             ' that window repaints.
+            ParamGrafic.Dispose()
             ParamGrafic = FrmPrincipal.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(180, 210, 240, 70)
 
         ElseIf m_FormulariTendonsActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmTendons.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(100, 210, 240, 70)
@@ -144,7 +145,6 @@ Partial Module MdlGrafics
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
 
-        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
         ParamGrafic.Dispose()
         ConfiguracioPen.Dispose()
         SolidBrush1.Dispose()
@@ -175,14 +175,15 @@ Partial Module MdlGrafics
         ColorTram = System.Drawing.Color.FromArgb(180, 210, 240, 70)
 
         ParamGrafic = FrmTendons.CreateGraphics
-        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
 
         If m_FormulariPrincipalActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmPrincipal.CreateGraphics
 
         ElseIf m_FormulariTendonsActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmTendons.CreateGraphics
 
         End If
@@ -245,7 +246,6 @@ Partial Module MdlGrafics
 
         ParamGrafic.DrawLine(ConfiguracioPen, Fixe1, Fixe3, Fixe1, Fixe4)
 
-        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
         ParamGrafic.Dispose()
         ConfiguracioPen.Dispose()
 
@@ -259,7 +259,6 @@ Partial Module MdlGrafics
     Public Sub DibuixarPilarInferiorNusDret(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmTendons.CreateGraphics
-        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -282,12 +281,14 @@ Partial Module MdlGrafics
 
         If m_FormulariPrincipalActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmPrincipal.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(180, 210, 240, 70)
 
         ElseIf m_FormulariTendonsActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmTendons.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(100, 210, 240, 70)
@@ -396,7 +397,6 @@ Partial Module MdlGrafics
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
 
-        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
         ParamGrafic.Dispose()
         ConfiguracioPen.Dispose()
         SolidBrush1.Dispose()
@@ -411,7 +411,6 @@ Partial Module MdlGrafics
     Public Sub DibuixarPilarInferiorNusEsquerra(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmTendons.CreateGraphics
-        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -434,12 +433,14 @@ Partial Module MdlGrafics
 
         If m_FormulariPrincipalActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmPrincipal.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(180, 210, 240, 70)
 
         ElseIf m_FormulariTendonsActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmTendons.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(100, 210, 240, 70)
@@ -541,7 +542,6 @@ Partial Module MdlGrafics
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
 
-        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
         ParamGrafic.Dispose()
         ConfiguracioPen.Dispose()
         SolidBrush1.Dispose()
@@ -557,7 +557,6 @@ Partial Module MdlGrafics
     Public Sub DibuixarPilarSuperiorNusDret(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmTendons.CreateGraphics
-        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -580,12 +579,14 @@ Partial Module MdlGrafics
 
         If m_FormulariPrincipalActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmPrincipal.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(180, 210, 240, 70)
 
         ElseIf m_FormulariTendonsActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmTendons.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(100, 210, 240, 70)
@@ -685,7 +686,6 @@ Partial Module MdlGrafics
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
 
-        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
         ParamGrafic.Dispose()
         ConfiguracioPen.Dispose()
         SolidBrush1.Dispose()
@@ -700,7 +700,6 @@ Partial Module MdlGrafics
     Public Sub DibuixarPilarSuperiorNusEsquerra(ByVal ClasseTrams As ClasseTram.CColTram, ByVal CoordX As Double, ByVal CoordY As Double)
 
         Dim ParamGrafic As System.Drawing.Graphics = FrmTendons.CreateGraphics
-        Dim ParamGraficInicial As System.Drawing.Graphics = ParamGrafic
         Dim ColorTram As System.Drawing.Color
         Dim NumeroDeTrams As Integer
         Dim SeccioMaxima As Double = 0
@@ -723,12 +722,14 @@ Partial Module MdlGrafics
 
         If m_FormulariPrincipalActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmPrincipal.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(180, 210, 240, 70)
 
         ElseIf m_FormulariTendonsActivat = True Then
 
+            ParamGrafic.Dispose()
             ParamGrafic = FrmTendons.CreateGraphics
 
             ColorTram = System.Drawing.Color.FromArgb(100, 210, 240, 70)
@@ -828,7 +829,6 @@ Partial Module MdlGrafics
 
         ParamGrafic.DrawLine(ConfiguracioPen, CoordX1, CoordY1, CoordX2, CoordY1)
 
-        If ParamGraficInicial IsNot ParamGrafic Then ParamGraficInicial.Dispose()
         ParamGrafic.Dispose()
         ConfiguracioPen.Dispose()
         SolidBrush1.Dispose()

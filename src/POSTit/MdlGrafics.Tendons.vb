@@ -144,7 +144,7 @@ Partial Module MdlGrafics
         ' Y, and ties keep the earlier span. PosicioYMaxima starts at 0, so if no value is
         ' positive, span 0 stays the reference.
         For aux1 = 0 To PrimerTram - 1
-            ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = If(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.K1 = TipusSeccio.Generica, 0.15, MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.CentreDeGravetatZ / 100)
+            ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = CentreDeGravetatZDibuixat(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio)
             PosicioYCentreGravetat = PosicioYBase + ValorCentreGravetatZSeccioAmbDistEsquerraNegativa
             If PosicioYCentreGravetat > PosicioYMaxima Then
                 PosicioYMaxima = PosicioYCentreGravetat
@@ -209,7 +209,7 @@ Partial Module MdlGrafics
                 For Punt = 0 To NumeroPunts - 2
                     ValorCentreGravetatZSeccioAmbDEsquerraInicial = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(d1inicial).Seccio.CentreDeGravetatZ / 100
                     TramDelPunt = MdlPrincipal.PuntDinsTram.EntrarDinsDelComponentDeLaColeccio(Punt).Tram.Denominacio - 1
-                    ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = If(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.K1 = TipusSeccio.Generica, 0.15, MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.CentreDeGravetatZ / 100)
+                    ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = CentreDeGravetatZDibuixat(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio)
 
                     If TramDelPunt = d1inicial Then
                         DeltaY = 0
@@ -453,13 +453,7 @@ Partial Module MdlGrafics
         ' Same choice of reference span as in DibuixarTotsElsPuntsDeInflexió, where
         ' generic sections also take a fixed 0.15.
         For aux1 = 0 To NumeroTrams - 1
-            Dim m_Seccio As CSeccio = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio
-            If m_Seccio.K1 = TipusSeccio.Generica Then
-                ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = 0.15
-            Else
-                ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio.CentreDeGravetatZ / 100
-            End If
-            m_Seccio = Nothing
+            ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = CentreDeGravetatZDibuixat(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(aux1).Seccio)
             PosicioYCentreGravetat = PosicioYBase + ValorCentreGravetatZSeccioAmbDistEsquerraNegativa
             If PosicioYCentreGravetat > PosicioYMaxima Then
                 PosicioYMaxima = PosicioYCentreGravetat
@@ -472,13 +466,7 @@ Partial Module MdlGrafics
 
         For Punt = 0 To NumeroDePuntsTendo - 1
             TramDelPunt = MdlPrincipal.PuntDinsTram.EntrarDinsDelComponentDeLaColeccio(Punt).Tram.Denominacio - 1
-            Dim m_Seccio As CSeccio = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio
-            If m_Seccio.K1 = TipusSeccio.Generica Then
-                ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = 0.15
-            Else
-                ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio.CentreDeGravetatZ / 100
-            End If
-            m_Seccio = Nothing
+            ValorCentreGravetatZSeccioAmbDistEsquerraNegativa = CentreDeGravetatZDibuixat(MdlPrincipal.Trams.EntrarDinsDelComponentDeLaColeccio(TramDelPunt).Seccio)
 
             ' Points outside the reference span are shifted by the difference between the
             ' reference span's centre of gravity and their own, so the whole tendon is drawn
@@ -841,5 +829,14 @@ Partial Module MdlGrafics
         Substratum2.Dispose()
         Substratum3.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' Centre of gravity in m that the tendon drawing gives a span's section: a generic section
+    ''' takes a fixed 0.15, the others CentreDeGravetatZ / 100.
+    ''' </summary>
+    Private Function CentreDeGravetatZDibuixat(ByVal Seccio As CSeccio) As Double
+        If Seccio.K1 = TipusSeccio.Generica Then Return 0.15
+        Return Seccio.CentreDeGravetatZ / 100
+    End Function
 
 End Module
