@@ -776,7 +776,7 @@ Partial Public Class FrmPrincipal
                     SeccioPilarSuperior = ClasseSeccions.EntrarDinsDelComponentDeLaColeccio(IndexSeccio)
                     LongitudPilarSuperior = Me.DataSet21.Nusos(j).LongitudPilarSuperior
 
-                    Nusos.AfegirNusAmbPilarInferior(Nu, Tipus, Material, SeccioPilarSuperior, LongitudPilarSuperior)
+                    Nusos.AfegirNusAmbPilarInferiorISuperior(Nu, Tipus, Material, Nothing, 0, SeccioPilarSuperior, LongitudPilarSuperior)
 
                 ElseIf Me.DataSet21.Nusos.Item(j).Tipus = "Pilar Sup i Inf" Then
 

@@ -126,6 +126,11 @@ Public Class TramsTests
             Assert.Equal("R30x60", Trams.EntrarDinsDelComponentDeLaColeccio(1).Seccio.Denominacio)
             Assert.Equal(3, Nusos.ComptarNumeroDeNusos)
             Assert.Equal("Encastat", Nusos.EntrarDinsDelComponentDeLaColeccio(2).Tipus)
+            ' An upper pillar lands on the upper side when the beam is rebuilt.
+            Frm.DataSet21.Nusos(1).Tipus = "Pilar Superior"
+            Frm.Button5_Click(Nothing, EventArgs.Empty)
+            Assert.Null(Nusos.EntrarDinsDelComponentDeLaColeccio(1).SeccioPilarInferior)
+            Assert.Equal("R30x60", Nusos.EntrarDinsDelComponentDeLaColeccio(1).SeccioPilarSuperior.Denominacio)
             Assert.Equal({2, 3}, FilesALaBase())
         Finally
             Frm.Close()
