@@ -724,9 +724,9 @@ Public Class FrmSecI
 
         'ens calculem l'amplada de l'ala inferior i superior
         AmpladaPeragut = (Val(TextBox1.Text) - Val(TextBox5.Text)) / 2
-        TextBox6.Text = AmpladaPeragut
+        TextBox6.Text = AmpladaPeragut.ToString(CultureInfo.InvariantCulture)
         VoladaInf = (Val(TextBox9.Text) - Val(TextBox5.Text)) / 2
-        TextBox7.Text = VoladaInf
+        TextBox7.Text = VoladaInf.ToString(CultureInfo.InvariantCulture)
 
         'dibuixem la figura inicial
         Me.Show()
@@ -749,7 +749,7 @@ Public Class FrmSecI
         If e.KeyChar = Chr(13) Then
             ' TextBox1 feeds the top overhang, so the overhang is recalculated before the redraw.
             Dim AmpladaPeragut As Double = (Val(TextBox1.Text) - Val(TextBox5.Text)) / 2
-            TextBox6.Text = AmpladaPeragut
+            TextBox6.Text = AmpladaPeragut.ToString(CultureInfo.InvariantCulture)
 
             DibuixarI()
         End If
@@ -778,9 +778,9 @@ Public Class FrmSecI
             Dim VoladaInf As Double
             ' The web thickness changes both overhangs, so both are recalculated here.
             Dim AmpladaPeragut As Double = (Val(TextBox1.Text) - Val(TextBox5.Text)) / 2
-            TextBox6.Text = AmpladaPeragut
+            TextBox6.Text = AmpladaPeragut.ToString(CultureInfo.InvariantCulture)
             VoladaInf = (Val(TextBox9.Text) - Val(TextBox5.Text)) / 2
-            TextBox7.Text = VoladaInf
+            TextBox7.Text = VoladaInf.ToString(CultureInfo.InvariantCulture)
 
             DibuixarI()
         End If
@@ -805,7 +805,7 @@ Public Class FrmSecI
         ' reaches Text, so the overhang reflects the text without this key. By the time Enter is
         ' pressed, it is current.
         Dim VoladaInf As Double = (Val(TextBox9.Text) - Val(TextBox5.Text)) / 2
-        TextBox7.Text = VoladaInf
+        TextBox7.Text = VoladaInf.ToString(CultureInfo.InvariantCulture)
         If e.KeyChar = Chr(13) Then
             DibuixarI()
         End If
@@ -818,8 +818,8 @@ Public Class FrmSecI
     ''' read again from the boxes, so values typed without Enter are the ones checked and stored.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
-        TextBox6.Text = (Val(TextBox1.Text) - Val(TextBox5.Text)) / 2
-        TextBox7.Text = (Val(TextBox9.Text) - Val(TextBox5.Text)) / 2
+        TextBox6.Text = ((Val(TextBox1.Text) - Val(TextBox5.Text)) / 2).ToString(CultureInfo.InvariantCulture)
+        TextBox7.Text = ((Val(TextBox9.Text) - Val(TextBox5.Text)) / 2).ToString(CultureInfo.InvariantCulture)
         m_Dada1 = Val(TextBox1.Text)
         m_Dada2 = Val(TextBox2.Text)
         m_Dada3 = Val(TextBox3.Text)
@@ -882,9 +882,8 @@ Public Class FrmSecI
         If Valor1 < 10 Then
             NouValor = 10
             TextBox1.Text = NouValor
-            ' This relies on implicit text-to-number conversion. It keeps the top overhang in step
-            ' with the new width; a web of 5 gives (10 − 5)/2 = 2.5.
-            TextBox6.Text = (TextBox1.Text - TextBox5.Text) / 2
+            ' Keeps the top overhang in step with the new width; a web of 5 gives (10 − 5)/2 = 2.5.
+            TextBox6.Text = ((Val(TextBox1.Text) - Val(TextBox5.Text)) / 2).ToString(CultureInfo.InvariantCulture)
         ElseIf Valor2 < 10 Then
             NouValor = 10
             TextBox2.Text = NouValor
@@ -892,7 +891,7 @@ Public Class FrmSecI
             NouValor = 10
             TextBox9.Text = NouValor
             ' Keeps the bottom overhang in step with the new bottom width in the same way.
-            TextBox7.Text = (TextBox9.Text - TextBox5.Text) / 2
+            TextBox7.Text = ((Val(TextBox9.Text) - Val(TextBox5.Text)) / 2).ToString(CultureInfo.InvariantCulture)
         ElseIf Valor3 < 2 Then
             NouValor = 2
             TextBox3.Text = NouValor
@@ -906,14 +905,14 @@ Public Class FrmSecI
             ' A flange narrower than the web is widened to web + 5; a web of 12 gives a width of
             ' 17.
             NouValor = Valor5 + 5
-            TextBox1.Text = NouValor
+            TextBox1.Text = NouValor.ToString(CultureInfo.InvariantCulture)
         ElseIf Valor9 < Valor5 Then
             NouValor = Valor5 + 5
-            TextBox9.Text = NouValor
+            TextBox9.Text = NouValor.ToString(CultureInfo.InvariantCulture)
         ElseIf Valor2 <= Valor3 + Valor4 Then
             ' The height is raised to 5 above the two flange thicknesses; 5 + 5 gives 15.
             NouValor = Valor3 + Valor4 + 5
-            TextBox2.Text = NouValor
+            TextBox2.Text = NouValor.ToString(CultureInfo.InvariantCulture)
         End If
 
     End Sub
@@ -948,10 +947,10 @@ Public Class FrmSecI
             TextBox5.Text = NouValor
         ElseIf Val(TextBox6.Text) = 0 Then
             NouValor = Val(TextBox1.Text) - Val(TextBox5.Text)
-            TextBox6.Text = NouValor
+            TextBox6.Text = NouValor.ToString(CultureInfo.InvariantCulture)
         ElseIf Val(TextBox7.Text) = 0 Then
             NouValor = Val(TextBox9.Text) - Val(TextBox5.Text)
-            TextBox7.Text = NouValor
+            TextBox7.Text = NouValor.ToString(CultureInfo.InvariantCulture)
         ElseIf Val(TextBox9.Text) = 0 Then
             NouValor = 10
             TextBox9.Text = NouValor

@@ -388,11 +388,11 @@ Public Class FrmSecQuadrada
             x2 = d2
 
             TextBox1.Text = y
-            TextBox2.Text = x2
+            TextBox2.Text = x2.ToString(CultureInfo.InvariantCulture)
         ElseIf d1 >= 10 And d2 < 10 Then
             y = 10
             x1 = d1
-            TextBox1.Text = x1
+            TextBox1.Text = x1.ToString(CultureInfo.InvariantCulture)
             TextBox2.Text = y
         Else
             'd1< 10 i d2<10

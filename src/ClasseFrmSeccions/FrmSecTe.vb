@@ -587,11 +587,11 @@ Public Class FrmSecTe
 
         ElseIf (Dada1 < Dada4) Then
             Valor = Dada4
-            TextBox1.Text = Valor
+            TextBox1.Text = Valor.ToString(CultureInfo.InvariantCulture)
 
         ElseIf (Dada2 < Dada3) Then
             Valor = Dada3
-            TextBox2.Text = Valor
+            TextBox2.Text = Valor.ToString(CultureInfo.InvariantCulture)
         End If
 
     End Sub

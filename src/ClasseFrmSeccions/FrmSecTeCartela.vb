@@ -724,12 +724,12 @@ Public Class FrmSecTeCartela
             ' Raised to the sum of both thicknesses. For example, height 12 with thicknesses 8 and
             ' 6 becomes 14.
             dada7 = dada3 + dada4
-            TextBox2.Text = dada7
+            TextBox2.Text = dada7.ToString(CultureInfo.InvariantCulture)
         ElseIf dada1 < dada5 + 2 * dada6 Then
             ' Raised to web plus two haunch steps. For example, width 12 with web 6 and haunch 4
             ' becomes 14.
             dada7 = dada5 + 2 * dada6
-            TextBox1.Text = dada7
+            TextBox1.Text = dada7.ToString(CultureInfo.InvariantCulture)
         End If
     End Sub
 
@@ -753,12 +753,12 @@ Public Class FrmSecTeCartela
         Dim dada4 As Double
         Dim dada5 As Double
         Dim dada6 As Double
-        If Val(TextBox1.Text) = 0 Then 'SI NO EXISTEIX
+        If Val(TextBox1.Text) = 0 And Val(TextBox5.Text) + 2 * Val(TextBox6.Text) <> 0 Then 'SI NO EXISTEIX
             ' Width defaults to web plus two haunch steps as the boxes read now, which is the
-            ' smallest width the width rule accepts; for example, 5 and 5 give 15. It comes out 0
-            ' while those boxes are also empty.
+            ' smallest width the width rule accepts; for example, 5 and 5 give 15. While those
+            ' boxes are also empty it waits, and the boxes below get their defaults first.
             dada1 = Val(TextBox5.Text) + 2 * Val(TextBox6.Text)
-            TextBox1.Text = dada1
+            TextBox1.Text = dada1.ToString(CultureInfo.InvariantCulture)
         ElseIf Val(TextBox2.Text) = 0 Then 'SI NO EXISTEIX
             dada2 = 10
             TextBox2.Text = dada2

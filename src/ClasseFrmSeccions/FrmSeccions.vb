@@ -133,6 +133,8 @@ Public Class FrmSeccions
         TextBox5.Text = Nothing
         'Seleccionar la node corresponent per poder borrar-la
         TreeView1.Select()
+        'Sense cap secció seleccionada no hi ha res a esborrar
+        If TreeView1.SelectedNode Is Nothing Then Exit Sub
         ' Index is the position among root nodes. It equals the collection index because the tree
         ' is flat and built in collection order.
         numnode = TreeView1.SelectedNode.Index
@@ -167,13 +169,15 @@ Public Class FrmSeccions
         'Variable per guardar el número de la secció que es vol editar
         Dim NumNode As Integer
         TreeView1.Select()
+        'Sense cap secció seleccionada no hi ha res a editar
+        If TreeView1.SelectedNode Is Nothing Then Exit Sub
         'Ens desplacem fins a la secció amb l'index corresponent al número de secció que es vol editar
         NumNode = TreeView1.SelectedNode.Index
         'DEPENENT DEL TIPUS DE SECCIÓ OBRIREM UN FORM O UN ALTRE
         If Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K1 = 1 Then
             'Omplim els TextBox amb les dades entrades prèviament
-            FrmSecQuadrada.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2
-            FrmSecQuadrada.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3
+            FrmSecQuadrada.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2.ToString(CultureInfo.InvariantCulture)
+            FrmSecQuadrada.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3.ToString(CultureInfo.InvariantCulture)
             ' The name box is filled from the node text. The closing handler later finds the
             ' section to overwrite by this name, not by its index.
             FrmSecQuadrada.TextBox3.Text = TreeView1.SelectedNode.Text
@@ -183,10 +187,10 @@ Public Class FrmSeccions
             FrmSecQuadrada.Show()
         ElseIf Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K1 = 2 Then
             'Omplim els TextBox amb les dades entrades prèviament
-            FrmSecTe.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2
-            FrmSecTe.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3
-            FrmSecTe.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5
-            FrmSecTe.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4
+            FrmSecTe.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2.ToString(CultureInfo.InvariantCulture)
+            FrmSecTe.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3.ToString(CultureInfo.InvariantCulture)
+            FrmSecTe.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5.ToString(CultureInfo.InvariantCulture)
+            FrmSecTe.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4.ToString(CultureInfo.InvariantCulture)
             FrmSecTe.TextBox5.Text = TreeView1.SelectedNode.Text
             'Definim la variable de valor Boolean segons la variable és gestionada de Segona Mà o de Primera Mà
             FrmSecTe.m_EstemEditantTe = m_EstemEditant
@@ -194,12 +198,12 @@ Public Class FrmSeccions
             FrmSecTe.Show()
         ElseIf Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K1 = 3 Then
             'Omplim els TextBox amb les dades entrades prèviament
-            FrmSecTeCartela.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2
-            FrmSecTeCartela.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3
-            FrmSecTeCartela.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5
-            FrmSecTeCartela.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K7
-            FrmSecTeCartela.TextBox5.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4
-            FrmSecTeCartela.TextBox6.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K6
+            FrmSecTeCartela.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2.ToString(CultureInfo.InvariantCulture)
+            FrmSecTeCartela.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3.ToString(CultureInfo.InvariantCulture)
+            FrmSecTeCartela.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5.ToString(CultureInfo.InvariantCulture)
+            FrmSecTeCartela.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K7.ToString(CultureInfo.InvariantCulture)
+            FrmSecTeCartela.TextBox5.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4.ToString(CultureInfo.InvariantCulture)
+            FrmSecTeCartela.TextBox6.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K6.ToString(CultureInfo.InvariantCulture)
             FrmSecTeCartela.TextBox7.Text = TreeView1.SelectedNode.Text
             'Definim la variable de valor Boolean segons la variable és gestionada de Segona Mà o de Primera Mà
             FrmSecTeCartela.m_EstemEditantTeCartela = m_EstemEditant
@@ -207,14 +211,14 @@ Public Class FrmSeccions
             FrmSecTeCartela.Show()
         ElseIf Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K1 = 4 Then
             'Omplim els TextBox amb les dades entrades prèviament
-            FrmSecI.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2
-            FrmSecI.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3
-            FrmSecI.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5
-            FrmSecI.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K8
-            FrmSecI.TextBox5.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4
-            FrmSecI.TextBox6.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K6
-            FrmSecI.TextBox7.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K7
-            FrmSecI.TextBox9.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K9
+            FrmSecI.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2.ToString(CultureInfo.InvariantCulture)
+            FrmSecI.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3.ToString(CultureInfo.InvariantCulture)
+            FrmSecI.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5.ToString(CultureInfo.InvariantCulture)
+            FrmSecI.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K8.ToString(CultureInfo.InvariantCulture)
+            FrmSecI.TextBox5.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4.ToString(CultureInfo.InvariantCulture)
+            FrmSecI.TextBox6.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K6.ToString(CultureInfo.InvariantCulture)
+            FrmSecI.TextBox7.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K7.ToString(CultureInfo.InvariantCulture)
+            FrmSecI.TextBox9.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K9.ToString(CultureInfo.InvariantCulture)
             FrmSecI.TextBox8.Text = TreeView1.SelectedNode.Text
             'Definim la variable de valor Boolean segons la variable és gestionada de Segona Mà o de Primera Mà
             FrmSecI.m_EstemEditantI = m_EstemEditant
@@ -222,7 +226,7 @@ Public Class FrmSeccions
             FrmSecI.Show()
         ElseIf Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K1 = 5 Then
             'Omplim els TextBox amb les dades entrades prèviament
-            FrmSecCircular.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2
+            FrmSecCircular.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2.ToString(CultureInfo.InvariantCulture)
             FrmSecCircular.TextBox2.Text = TreeView1.SelectedNode.Text
             'Definim la variable de valor Boolean segons la variable és gestionada de Segona Mà o de Primera Mà
             FrmSecCircular.m_EstemEditantCircular = m_EstemEditant
@@ -230,11 +234,11 @@ Public Class FrmSeccions
             FrmSecCircular.Show()
         ElseIf Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K1 = 6 Then
             'Omplim els TextBox amb les dades entrades prèviament
-            FrmSecGenerica.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5
-            FrmSecGenerica.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K6
-            FrmSecGenerica.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3
-            FrmSecGenerica.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4
-            FrmSecGenerica.TextBox5.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2
+            FrmSecGenerica.TextBox1.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K5.ToString(CultureInfo.InvariantCulture)
+            FrmSecGenerica.TextBox2.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K6.ToString(CultureInfo.InvariantCulture)
+            FrmSecGenerica.TextBox3.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K3.ToString(CultureInfo.InvariantCulture)
+            FrmSecGenerica.TextBox4.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K4.ToString(CultureInfo.InvariantCulture)
+            FrmSecGenerica.TextBox5.Text = Seccio.EntrarDinsDelComponentDeLaColeccio(NumNode).K2.ToString(CultureInfo.InvariantCulture)
             FrmSecGenerica.TextBox7.Text = TreeView1.SelectedNode.Text
             'Definim la variable de valor Boolean segons la variable és gestionada de Segona Mà o de Primera Mà
             FrmSecGenerica.m_EstemEditantGenerica = m_EstemEditant
@@ -490,10 +494,9 @@ Public Class FrmSeccions
                     ' not editing, so an edited section may keep its own name.
                     If Condicio = False Then
                         'Doncs li donem els valors que correspon
-                        BaseSeccioExistent = FrmSecQuadrada.TextBox1.Text
-                        ' These implicit String-to-Double conversions throw InvalidCastException
-                        ' on non-numeric or empty text. Val, used further down, returns 0 instead.
-                        AlçadaSeccioExistent = FrmSecQuadrada.TextBox2.Text
+                        BaseSeccioExistent = Val(FrmSecQuadrada.TextBox1.Text)
+                        ' Val, as further down, reads empty or non-numeric text as 0.
+                        AlçadaSeccioExistent = Val(FrmSecQuadrada.TextBox2.Text)
                         'SI ENS SALTA UN SEGON AVÍS PER EDITAR VOL DIR QUE ÉS UNA SEGONA MÀ
                         FrmAvisEditar = New FrmAvisEditar
                         ' The field now points at a fresh form, so the closing form's FormClosed
@@ -501,8 +504,8 @@ Public Class FrmSeccions
                         ' path, so it stays as it was. The name box is not copied, so the user has
                         ' to type a different name in the reopened form.
                         FrmSecQuadrada = New FrmSecQuadrada
-                        FrmSecQuadrada.TextBox1.Text = BaseSeccioExistent
-                        FrmSecQuadrada.TextBox2.Text = AlçadaSeccioExistent
+                        FrmSecQuadrada.TextBox1.Text = BaseSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecQuadrada.TextBox2.Text = AlçadaSeccioExistent.ToString(CultureInfo.InvariantCulture)
                         FrmSecQuadrada.Show()
                         FrmAvisEditar.Show()
                         ' Leaves before the tree is emptied. m_EstemEditant is already False on
@@ -630,21 +633,19 @@ Public Class FrmSeccions
                     ' As for rectangular sections, a clash is only reported when not editing.
                     If Condicio = False Then
                         'Doncs li donem els valors que correspon
-                        AmpladaSeccioExistent = FrmSecTe.TextBox1.Text
-                        ' The implicit conversions throw on non-numeric text, unlike the Val calls
-                        ' below.
-                        AlçadaSeccioExistent = FrmSecTe.TextBox2.Text
-                        EspessorAlaSeccioExistent = FrmSecTe.TextBox3.Text
-                        EspessorAnimaSeccioExistent = FrmSecTe.TextBox4.Text
+                        AmpladaSeccioExistent = Val(FrmSecTe.TextBox1.Text)
+                        AlçadaSeccioExistent = Val(FrmSecTe.TextBox2.Text)
+                        EspessorAlaSeccioExistent = Val(FrmSecTe.TextBox3.Text)
+                        EspessorAnimaSeccioExistent = Val(FrmSecTe.TextBox4.Text)
                         'SI ENS SALTA UN SEGON AVÍS PER EDITAR VOL DIR QUE ÉS UNA SEGONA MÀ
                         FrmAvisEditar = New FrmAvisEditar
                         ' Rebinds the handlers to the new form. The name is not carried over, so
                         ' the user must enter another one.
                         FrmSecTe = New FrmSecTe
-                        FrmSecTe.TextBox1.Text = AmpladaSeccioExistent
-                        FrmSecTe.TextBox2.Text = AlçadaSeccioExistent
-                        FrmSecTe.TextBox3.Text = EspessorAlaSeccioExistent
-                        FrmSecTe.TextBox4.Text = EspessorAnimaSeccioExistent
+                        FrmSecTe.TextBox1.Text = AmpladaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecTe.TextBox2.Text = AlçadaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecTe.TextBox3.Text = EspessorAlaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecTe.TextBox4.Text = EspessorAnimaSeccioExistent.ToString(CultureInfo.InvariantCulture)
                         FrmSecTe.Show()
                         FrmAvisEditar.Show()
                         Exit Sub
@@ -759,25 +760,23 @@ Public Class FrmSeccions
                     Condicio = (m_EstemEditant = True) <> 0
                     If Condicio = False Then
                         'Doncs li donem els valors que correspon
-                        AmpladaSeccioExistent = FrmSecTeCartela.TextBox1.Text
-                        ' The implicit conversions throw on non-numeric text, unlike the Val calls
-                        ' below.
-                        AlçadaSeccioExistent = FrmSecTeCartela.TextBox2.Text
-                        EspessorAlaSuperiorSeccioExistent = FrmSecTeCartela.TextBox3.Text
-                        EspessorAlaInferiorSeccioExistent = FrmSecTeCartela.TextBox4.Text
-                        EspessorAnimaSeccioExistent = FrmSecTeCartela.TextBox5.Text
-                        VolAlaInferiorSeccioExistent = FrmSecTeCartela.TextBox6.Text
+                        AmpladaSeccioExistent = Val(FrmSecTeCartela.TextBox1.Text)
+                        AlçadaSeccioExistent = Val(FrmSecTeCartela.TextBox2.Text)
+                        EspessorAlaSuperiorSeccioExistent = Val(FrmSecTeCartela.TextBox3.Text)
+                        EspessorAlaInferiorSeccioExistent = Val(FrmSecTeCartela.TextBox4.Text)
+                        EspessorAnimaSeccioExistent = Val(FrmSecTeCartela.TextBox5.Text)
+                        VolAlaInferiorSeccioExistent = Val(FrmSecTeCartela.TextBox6.Text)
                         'SI ENS SALTA UN SEGON AVÍS PER EDITAR VOL DIR QUE ÉS UNA SEGONA MÀ
                         FrmAvisEditar = New FrmAvisEditar
                         ' Rebinds the handlers to the new form. The name is not carried over, so
                         ' the user must enter another one.
                         FrmSecTeCartela = New FrmSecTeCartela
-                        FrmSecTeCartela.TextBox1.Text = AmpladaSeccioExistent
-                        FrmSecTeCartela.TextBox2.Text = AlçadaSeccioExistent
-                        FrmSecTeCartela.TextBox3.Text = EspessorAlaSuperiorSeccioExistent
-                        FrmSecTeCartela.TextBox4.Text = EspessorAlaInferiorSeccioExistent
-                        FrmSecTeCartela.TextBox5.Text = EspessorAnimaSeccioExistent
-                        FrmSecTeCartela.TextBox6.Text = VolAlaInferiorSeccioExistent
+                        FrmSecTeCartela.TextBox1.Text = AmpladaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecTeCartela.TextBox2.Text = AlçadaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecTeCartela.TextBox3.Text = EspessorAlaSuperiorSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecTeCartela.TextBox4.Text = EspessorAlaInferiorSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecTeCartela.TextBox5.Text = EspessorAnimaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecTeCartela.TextBox6.Text = VolAlaInferiorSeccioExistent.ToString(CultureInfo.InvariantCulture)
                         FrmSecTeCartela.Show()
                         FrmAvisEditar.Show()
                         Exit Sub
@@ -894,29 +893,27 @@ Public Class FrmSeccions
                     Condicio = (m_EstemEditant = True) <> 0
                     If Condicio = False Then
                         'Doncs li donem els valors que correspon
-                        AmpladaSeccioExistent = FrmSecI.TextBox1.Text
-                        ' The implicit conversions throw on non-numeric text, unlike the Val calls
-                        ' below.
-                        AlçadaSeccioExistent = FrmSecI.TextBox2.Text
-                        VolAlaSuperiorSeccioExistent = FrmSecI.TextBox3.Text
-                        VolAlaInferiorSeccioExistent = FrmSecI.TextBox4.Text
-                        EspessorAlaSuperiorSeccioExistent = FrmSecI.TextBox5.Text
-                        EspessorAlaInferiorSeccioExistent = FrmSecI.TextBox6.Text
-                        EspessorAnimaSeccioExistent = FrmSecI.TextBox7.Text
-                        AmpladaInferiorSeccioExistent = FrmSecI.TextBox9.Text
+                        AmpladaSeccioExistent = Val(FrmSecI.TextBox1.Text)
+                        AlçadaSeccioExistent = Val(FrmSecI.TextBox2.Text)
+                        VolAlaSuperiorSeccioExistent = Val(FrmSecI.TextBox3.Text)
+                        VolAlaInferiorSeccioExistent = Val(FrmSecI.TextBox4.Text)
+                        EspessorAlaSuperiorSeccioExistent = Val(FrmSecI.TextBox5.Text)
+                        EspessorAlaInferiorSeccioExistent = Val(FrmSecI.TextBox6.Text)
+                        EspessorAnimaSeccioExistent = Val(FrmSecI.TextBox7.Text)
+                        AmpladaInferiorSeccioExistent = Val(FrmSecI.TextBox9.Text)
                         'SI ENS SALTA UN SEGON AVÍS PER EDITAR VOL DIR QUE ÉS UNA SEGONA MÀ
                         FrmAvisEditar = New FrmAvisEditar
                         ' Rebinds the handlers to the new form. The name is not carried over, so
                         ' the user must enter another one.
                         FrmSecI = New FrmSecI
-                        FrmSecI.TextBox1.Text = AmpladaSeccioExistent
-                        FrmSecI.TextBox2.Text = AlçadaSeccioExistent
-                        FrmSecI.TextBox3.Text = VolAlaSuperiorSeccioExistent
-                        FrmSecI.TextBox4.Text = VolAlaInferiorSeccioExistent
-                        FrmSecI.TextBox5.Text = EspessorAlaSuperiorSeccioExistent
-                        FrmSecI.TextBox6.Text = EspessorAlaInferiorSeccioExistent
-                        FrmSecI.TextBox7.Text = EspessorAnimaSeccioExistent
-                        FrmSecI.TextBox9.Text = AmpladaInferiorSeccioExistent
+                        FrmSecI.TextBox1.Text = AmpladaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecI.TextBox2.Text = AlçadaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecI.TextBox3.Text = VolAlaSuperiorSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecI.TextBox4.Text = VolAlaInferiorSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecI.TextBox5.Text = EspessorAlaSuperiorSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecI.TextBox6.Text = EspessorAlaInferiorSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecI.TextBox7.Text = EspessorAnimaSeccioExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecI.TextBox9.Text = AmpladaInferiorSeccioExistent.ToString(CultureInfo.InvariantCulture)
                         FrmSecI.Show()
                         FrmAvisEditar.Show()
                         Exit Sub
@@ -1030,13 +1027,13 @@ Public Class FrmSeccions
                     Condicio = (m_EstemEditant = True) <> 0
                     If Condicio = False Then
                         'Doncs li donem els valors que correspon
-                        DiametreSeccioExistent = FrmSecCircular.TextBox1.Text
+                        DiametreSeccioExistent = Val(FrmSecCircular.TextBox1.Text)
                         'SI ENS SALTA UN SEGON AVÍS PER EDITAR VOL DIR QUE ÉS UNA SEGONA MÀ
                         FrmAvisEditar = New FrmAvisEditar
                         ' Rebinds the handlers to the new form. The name is not carried over, so
                         ' the user must enter another one.
                         FrmSecCircular = New FrmSecCircular
-                        FrmSecCircular.TextBox1.Text = DiametreSeccioExistent
+                        FrmSecCircular.TextBox1.Text = DiametreSeccioExistent.ToString(CultureInfo.InvariantCulture)
                         FrmSecCircular.Show()
                         FrmAvisEditar.Show()
                         Exit Sub
@@ -1150,23 +1147,21 @@ Public Class FrmSeccions
                     Condicio = (m_EstemEditant = True) <> 0
                     If Condicio = False Then
                         'Doncs li donem els valors que correspon
-                        InerciaYExistent = FrmSecGenerica.TextBox1.Text
-                        ' The implicit conversions throw on non-numeric text, unlike the Val calls
-                        ' below.
-                        InerciaZExistent = FrmSecGenerica.TextBox2.Text
-                        CdgExistent = FrmSecGenerica.TextBox3.Text
-                        AreaExistent = FrmSecGenerica.TextBox4.Text
-                        PerimetreExistent = FrmSecGenerica.TextBox5.Text
+                        InerciaYExistent = Val(FrmSecGenerica.TextBox1.Text)
+                        InerciaZExistent = Val(FrmSecGenerica.TextBox2.Text)
+                        CdgExistent = Val(FrmSecGenerica.TextBox3.Text)
+                        AreaExistent = Val(FrmSecGenerica.TextBox4.Text)
+                        PerimetreExistent = Val(FrmSecGenerica.TextBox5.Text)
                         'SI ENS SALTA UN SEGON AVÍS PER EDITAR VOL DIR QUE ÉS UNA SEGONA MÀ
                         FrmAvisEditar = New FrmAvisEditar
                         ' Rebinds the handlers to the new form. The name is not carried over, so
                         ' the user must enter another one.
                         FrmSecGenerica = New FrmSecGenerica
-                        FrmSecGenerica.TextBox1.Text = InerciaYExistent
-                        FrmSecGenerica.TextBox2.Text = InerciaZExistent
-                        FrmSecGenerica.TextBox3.Text = CdgExistent
-                        FrmSecGenerica.TextBox4.Text = AreaExistent
-                        FrmSecGenerica.TextBox5.Text = PerimetreExistent
+                        FrmSecGenerica.TextBox1.Text = InerciaYExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecGenerica.TextBox2.Text = InerciaZExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecGenerica.TextBox3.Text = CdgExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecGenerica.TextBox4.Text = AreaExistent.ToString(CultureInfo.InvariantCulture)
+                        FrmSecGenerica.TextBox5.Text = PerimetreExistent.ToString(CultureInfo.InvariantCulture)
                         FrmSecGenerica.Show()
                         FrmAvisEditar.Show()
                         Exit Sub

@@ -48,8 +48,8 @@ Public Class SeccionsTests
 
     ''' <summary>
     ''' Clicks toolbar button Boto, and once its form T is open fills the boxes ("TextBoxN=valor"),
-    ''' without Enter, and presses Acceptar. A form left open after that (rejected) is closed with
-    ''' Close, as with the window's X.
+    ''' without Enter, presses any button named on its own (while the form is open), and presses
+    ''' Acceptar. A form left open after that (rejected) is closed with Close, as with the window's X.
     ''' </summary>
     Private Sub Afegir(Of T As Form)(ByVal Boto As Integer, ByVal ParamArray Caixes() As String)
         Dim Rellotge As New Timer With {.Interval = 30}
@@ -58,7 +58,11 @@ Public Class SeccionsTests
                                       If Frm Is Nothing Then Exit Sub
                                       Rellotge.Stop()
                                       For Each Caixa In Caixes
-                                          Control(Frm, Caixa.Split("="c)(0)).Text = Caixa.Split("="c)(1)
+                                          If Not Caixa.Contains("=") Then
+                                              If Frm.Visible Then CType(Control(Frm, Caixa), Button).PerformClick()
+                                          Else
+                                              Control(Frm, Caixa.Split("="c)(0)).Text = Caixa.Split("="c)(1)
+                                          End If
                                       Next
                                       CType(Control(Frm, "Button1"), Button).PerformClick()
                                       If Frm.Visible Then Frm.Close()
@@ -111,6 +115,10 @@ Public Class SeccionsTests
     ''' </summary>
     <Fact>
     Public Sub GenericaEditadaIElNomRepetit()
+        ' Editar and Eliminar with nothing selected do nothing.
+        CType(Control(F, "Button3"), Button).PerformClick()
+        CType(Control(F, "Button4"), Button).PerformClick()
+        Assert.Null(Obert(Of FrmAvisEsborrar)())
         Afegir(Of FrmSecGenerica)(6, "TextBox1=1000", "TextBox2=130", "TextBox3=833", "TextBox4=500", "TextBox5=5", "TextBox7=G")
         Dim Arbre = CType(Control(F, "TreeView1"), TreeView)
         Arbre.SelectedNode = Arbre.Nodes(0)
@@ -121,12 +129,51 @@ Public Class SeccionsTests
         CType(Control(Edicio, "Button1"), Button).PerformClick()
         Assert.Equal({5.0, 833, 600}, {F.Seccio(0).CentreDeGravetatZ, F.Seccio(0).InerciaY, F.Seccio(0).InerciaZ})
 
-        Afegir(Of FrmSecQuadrada)(1, "TextBox3=G")
+        ' "40cm" passes Acceptar (Val reads 40), and the form reopened for a new name gets 40.
+        Afegir(Of FrmSecQuadrada)(1, "TextBox1=40cm", "TextBox3=G")
         Assert.Equal({"FrmAvisEditar"}, Avisos)
+        Assert.Equal("40", Control(Obert(Of FrmSecQuadrada)(), "TextBox1").Text)
         Obert(Of FrmSecQuadrada)().Close()
         Assert.Equal(1, CInt(F.Seccio.ComptarNumeroDeSeccions()))
         Assert.Equal(6, CInt(F.Seccio(0).K1))
         Assert.Equal(1, Arbre.Nodes.Count)
+    End Sub
+
+    ''' <summary>
+    ''' Under a culture whose decimal separator is a comma, the sizes that the forms write into their
+    ''' boxes (corrections, I overhangs, an edited section's values) are read back whole by Val:
+    ''' rectangle 12.5 wide raised to 10 high; T with haunch raised to 5.5 + 5 = 10.5 high; I 8 wide
+    ''' (web "5abc") widened to 10, overhang 2.5; the rectangle edited and accepted unchanged.
+    ''' </summary>
+    <Fact>
+    Public Sub LesMidesQueEscriuenElsFormularisEsLlegeixenSenceres()
+        Dim Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ca-ES")
+        Try
+            Afegir(Of FrmSecQuadrada)(1, "TextBox1=12.5", "TextBox2=5", "TextBox3=R", "Button1")
+            Afegir(Of FrmSecTeCartela)(3, "TextBox2=10", "TextBox3=5.5", "TextBox7=TC", "Button1")
+            Afegir(Of FrmSecI)(4, "TextBox1=8", "TextBox5=5abc", "TextBox8=I", "Button1")
+            Assert.Equal({"FrmAvis", "FrmAvis3", "FrmAvis4"}, Avisos)
+            Assert.Equal({12.5, 10, 10.5, 10, 2.5}, {F.Seccio(0).K2, F.Seccio(0).K3, F.Seccio(1).K3, F.Seccio(2).K2, F.Seccio(2).K6})
+            Dim Arbre = CType(Control(F, "TreeView1"), TreeView)
+            Arbre.SelectedNode = Arbre.Nodes(0)
+            CType(Control(F, "Button3"), Button).PerformClick()
+            CType(Control(Obert(Of FrmSecQuadrada)(), "Button1"), Button).PerformClick()
+            Assert.Equal(12.5, F.Seccio(0).K2)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A T with haunch whose six boxes are all empty gets one default per Acceptar (the width, from
+    ''' web and haunch, once the web has one), is raised to the minimum width of 10, and is stored.
+    ''' </summary>
+    <Fact>
+    Public Sub TeAmbCartelaBuidaRepOElsValorsPerDefecte()
+        Afegir(Of FrmSecTeCartela)(3, {"TextBox1=", "TextBox2=", "TextBox3=", "TextBox4=", "TextBox5=", "TextBox6=", "TextBox7=TC"}.Concat(Enumerable.Repeat("Button1", 8)).ToArray())
+        Assert.Equal(1, CInt(F.Seccio.ComptarNumeroDeSeccions()))
+        Assert.Equal({10.0, 10, 2, 2, 2, 2}, {F.Seccio(0).K2, F.Seccio(0).K3, F.Seccio(0).K4, F.Seccio(0).K5, F.Seccio(0).K6, F.Seccio(0).K7})
     End Sub
 
     ''' <summary>
